@@ -1,0 +1,246 @@
+Imports System.Data.OleDb
+Imports System.IO
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private Sub nodedetail(ByVal etag As String)
+
+        Dim cmd1 As New OleDbCommand
+        Dim da1 As New OleDbDataAdapter
+        Dim ds3 As New DataSet
+        Dim bs3 As New BindingSource
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        ListView1.Items.Clear()
+        bsnode.MoveFirst()
+        bsnode.Position = bsnode.Find("key", etag)
+        Dim c4 As DataRowView = bsnode.Current
+        depth = c4.Row("depth")
+        ' Set here and cleared after a delete. Both buttons refuse to act until a category has
+        ' been selected.
+        select_node = True
+
+        Dim sql1 As String = "select * from file where instr( key ,?)> 0"
+        cmd1.CommandType = CommandType.Text
+        cmd1.CommandText = sql1
+        ' Keys are wrapped in "@" so a search for node "1" matches "@1@" but not "@12@". A file
+        ' row may list several nodes, as "@1@7@", and then shows under each of them.
+        cmd1.Parameters.AddWithValue("@key", CStr("@" & c4.Row("key") & "@"))
+        cmd1.Connection = con
+        da1.SelectCommand = cmd1
+        da1.Fill(ds3, "file")
+        bs3.DataSource = ds3
+        bs3.DataMember = "file"
+
+        Dim c3 As DataRowView
+        Dim i As Integer
+        Dim lvindex As String
+
+        If bs3.Count > 0 Then
+            ' Rows are walked with Current and MoveNext, so the count gives the number of steps
+            ' and the index itself is never read.
+            For i = 1 To bs3.Count
+
+                c3 = bs3.Current
+
+                lvindex = ListView1.Items.Count + 1
+
+                ' An empty filesize marks a folder entry (image 0). Anything else is a file (image
+                ' 1). Entries whose folder or file is gone from disk are drawn in BurlyWood.
+                If c3.Row("filesize") = "" Then
+                    ListView1.Items.Add(c3.Row("filename"), 0)
+                    If My.Computer.FileSystem.DirectoryExists(c3.Row("url")) = False Then
+                        ListView1.Items.Item(ListView1.Items.Count - 1).ForeColor = Color.BurlyWood
+                    End If
+                Else
+                    ListView1.Items.Add(c3.Row("filename"), 1)
+                    If My.Computer.FileSystem.FileExists(c3.Row("url")) = False Then
+                        ListView1.Items.Item(ListView1.Items.Count - 1).ForeColor = Color.BurlyWood
+                    End If
+                End If
+
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c3.Row("path"))
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c3.Row("filesize"))
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c3.Row("loadtime"))
+
+                bs3.MoveNext()
+            Next
+        End If
+        ' Remembered so load_folder_Click can put bsnode back on this category after other code
+        ' moves it.
+        node_pos = bsnode.Position
+
+
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Dim c4 As DataRowView
+        Dim i As Integer
+        If Not select_node Then
+            MsgBox("please select a node first!")
+        Else
+            TreeView1.BeginUpdate()
+            ' Tree nodes are added with their key as the node name, so Find by key returns the
+            ' selected node itself.
+            Dim tnode As TreeNode() = Me.TreeView1.Nodes.Find(Me.TreeView1.SelectedNode.Tag, True)
+            Dim parentNode As TreeNode = tnode(0)
+
+            bsnode.MoveFirst()
+            bsnode.Position = bsnode.Find("key", parentNode.Tag)
+            c4 = bsnode.Current
+            c4.Delete()
+            bsnode.MoveFirst()
+            bsnode.EndEdit()
+            NodeTableAdapter.Update(Node1DataSet1.node)
+            NodeTableAdapter.Fill(Node1DataSet1.node)
+            TreeView1.Nodes.Clear()
+            depth = 0
+            ' Sorting by depth adds every parent before its children, so the Find on father below
+            ' can succeed.
+            bsnode.Sort = "depth"
+            bsnode.MoveFirst()
+            For i = 1 To bsnode.Count
+                c4 = bsnode.Current
+                ' "root" in father marks a top-level category.
+                If c4.Row("father") = "root" Then
+                    TreeView1.Nodes.Add(c4.Row("key"), c4.Row("name"))
+                    TreeView1.Nodes.Item(TreeView1.Nodes.Count - 1).Tag = c4.Row("key")
+                Else
+                    tnode = TreeView1.Nodes.Find(c4.Row("father"), True)
+                    ' A row whose father is not in the tree is skipped. This applies to children
+                    ' of the category just deleted, which stay in the table but are no longer
+                    ' shown.
+                    If tnode.Length = 0 Then
+                    Else
+                        parentNode = tnode(0)
+                        parentNode.Nodes.Add(c4.Row("key"), c4.Row("name"))
+                        parentNode.Nodes.Item(parentNode.Nodes.Count - 1).Tag = c4.Row("key")
+                    End If
+                End If
+                TreeView1.EndUpdate()
+                bsnode.MoveNext()
+            Next
+            TreeView1.EndUpdate()
+            select_node = False
+        End If
+
+    End Sub
+
+    Private Sub load_folder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles load_folder.Click
+
+        Dim c1, c4 As DataRowView
+        Dim pos As Integer
+        Dim path, filename As String
+
+        Dim lvindex As String
+        If Not select_node Then
+            MsgBox("please select a node first")
+        Else
+            bsnode.Position = node_pos
+            If fd.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+                Exit Sub
+            End If
+
+            ' With no file rows yet there is nothing to Find against, so a new row is added
+            ' directly.
+            If bsfile.Count = 0 Then
+                bsfile.AddNew()
+                bsfile.MoveLast()
+                c1 = bsfile.Current
+                bsnode.Position = node_pos
+                c4 = bsnode.Current
+
+                ' InStrRev is 1-based, so Substring(pos) starts just after the last "\". For
+                ' "C:\data\docs" pos is 8 and filename is "docs". For a drive root such as "C:\"
+                ' the name comes out empty.
+                pos = InStrRev(fd.SelectedPath, "\")
+                If pos = 0 Then
+                    filename = fd.SelectedPath
+                Else
+                    path = fd.SelectedPath.Substring(0, pos - 2)
+                    filename = fd.SelectedPath.Substring(pos, fd.SelectedPath.Length - pos)
+                End If
+
+                c1.Row("path") = fd.SelectedPath
+
+                c1.Row("loadtime") = Now
+                c1.Row("url") = fd.SelectedPath
+                c1.Row("path") = fd.SelectedPath
+                c1.Row("key") = "@" & c4.Row("key") & "@"
+                c1.Row("filesize") = ""
+                c1.Row("filename") = filename
+
+
+                lvindex = ListView1.Items.Count + 1
+                ListView1.Items.Add(c1.Row("filename"), 0)
+
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("url"))
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("")
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("loadtime"))
+                ' Changes are written to the database and the table is then read back, so the
+                ' dataset matches what was stored.
+                bsfile.EndEdit()
+                FileTableAdapter.Update(node1DataSet1.file)
+                FileTableAdapter.Fill(node1DataSet1.file)
+            Else
+
+                bsfile.MoveFirst()
+                bsfile.Position = bsfile.Find("url", fd.SelectedPath)
+                c1 = bsfile.Current
+                ' A url that differs from the selected path means this folder is not stored yet,
+                ' so a new row is made for it.
+                If Not c1.Row("url") = fd.SelectedPath Then
+                    bsfile.AddNew()
+                    bsfile.MoveLast()
+                    c1 = bsfile.Current
+                    bsnode.Position = node_pos
+                    c4 = bsnode.Current
+                    c1.Row("path") = fd.SelectedPath
+                    c1.Row("loadtime") = Now
+                    c1.Row("url") = fd.SelectedPath
+                    pos = InStrRev(fd.SelectedPath, "\")
+                    If pos = 0 Then
+                        filename = fd.SelectedPath
+                    Else
+                        path = fd.SelectedPath.Substring(0, pos - 2)
+                        filename = fd.SelectedPath.Substring(pos, fd.SelectedPath.Length - pos)
+                    End If
+                    c1.Row("path") = fd.SelectedPath
+                    c1.Row("key") = "@" & c4.Row("key") & "@"
+                    c1.Row("filesize") = ""
+                    c1.Row("filename") = filename
+
+                    lvindex = ListView1.Items.Count + 1
+                    ListView1.Items.Add(c1.Row("filename"), 0)
+
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("url"))
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("")
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("loadtime"))
+                Else
+                    c1 = bsfile.Current
+                    c4 = bsnode.Current
+                    Try
+                        ' The folder is already stored. This node is appended to its key list
+                        ' unless already listed, so "@1@" becomes "@1@7@".
+                        If InStr(c1.Row("key"), "@" & c4.Row("key") & "@") = 0 Then
+                            c1.Row("key") = c1.Row("key") & c4.Row("key") & "@"
+                        End If
+                    Catch ex As Exception
+                        c1.Row("key") = "@" & c4.Row("key") & "@"
+                    End Try
+                    lvindex = ListView1.Items.Count + 1
+                    ListView1.Items.Add(c1.Row("filename"), 0)
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("url"))
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("")
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("loadtime"))
+                End If
+                bsfile.EndEdit()
+                FileTableAdapter.Update(node1DataSet1.file)
+                FileTableAdapter.Fill(node1DataSet1.file)
+            End If
+
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,287 @@
+Imports System.Runtime.InteropServices
+Imports System.Management
+Module Module1
+    Public depth As Integer
+    Public select_node As Boolean
+    Public node_pos As Integer
+    Public sorting As Boolean
+    Public copys() As String
+    Public nodecut As TreeNode
+    Public cutorcopy As Boolean
+    Public cutitem() As ListViewItem
+    Public cutfilenode As Integer
+    Public beginchange As Boolean
+    Public macode As String
+    Public Sub jiqima()
+        Dim capacity As UInteger
+        Dim firstcapacity As UInteger
+        Dim serial As String
+
+        Dim mos As New ManagementObjectSearcher("SELECT * FROM Win32_DiskDrive")
+        Dim mos1 As New ManagementObjectSearcher("SELECT * FROM Win32_Processor")
+        Dim mos3 As New ManagementObjectSearcher("SELECT * FROM Win32_BaseBoard")
+        Dim mos2 As New System.Management.ManagementObjectSearcher("Select * from Win32_BIOS")
+        Dim i As Integer = 0
+
+        For Each wmi As ManagementObject In mos.Get
+            capacity = wmi("signature")
+
+            i = i + 1
+            If i = 1 Then
+                firstcapacity = capacity
+            End If
+
+        Next
+
+        macode = Trim(firstcapacity.ToString)
+        For Each wmi As ManagementObject In mos3.Get
+            serial = wmi("SerialNumber")
+        Next
+        macode = Trim(macode & serial)
+        For Each wmi As ManagementObject In mos2.Get
+            serial = wmi("SerialNumber")
+
+        Next
+        macode = Trim(macode & serial)
+    End Sub
+End Module
+Class ListViewItemComparer
+    Implements System.Collections.IComparer
+    Private col As Integer
+    Public Sub New()
+
+        col = 0
+
+    End Sub
+    Public Sub New(ByVal column As Integer)
+
+        col = column
+
+    End Sub
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
+
+        If sorting Then
+            Return [String].Compare(DirectCast(x, ListViewItem).SubItems(col).Text, DirectCast(y, ListViewItem).SubItems(col).Text)
+
+        Else
+            Return -[String].Compare(DirectCast(x, ListViewItem).SubItems(col).Text, DirectCast(y, ListViewItem).SubItems(col).Text)
+
+        End If
+    End Function
+End Class
+Class ListViewItemComparer1
+    Implements System.Collections.IComparer
+    Private col As Integer
+    Public Sub New()
+
+        col = 0
+
+    End Sub
+    Public Sub New(ByVal column As Integer)
+
+        col = column
+
+    End Sub
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
+        Dim xn As Double = 0
+        Dim yn As Double = 0
+        If DirectCast(x, ListViewItem).SubItems(col).Text <> "" Then
+            xn = Val(DirectCast(x, ListViewItem).SubItems(col).Text)
+        End If
+        If DirectCast(y, ListViewItem).SubItems(col).Text <> "" Then
+            yn = Val(DirectCast(y, ListViewItem).SubItems(col).Text)
+        End If
+        If xn = yn Then
+            Return 0
+        End If
+        If sorting Then
+            If xn > yn Then
+                Return 1
+            Else
+                Return -1
+            End If
+        Else
+            If xn > yn Then
+                Return -1
+            Else
+                Return 1
+            End If
+        End If
+
+    End Function
+End Class
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+
+
+        IconToolStripMenuItem.Checked = True
+        DetailToolStripMenuItem.Checked = False
+        ToolStripButton2.Checked = False
+        ToolStripButton3.Checked = True
+        ListView1.View = View.LargeIcon
+
+    End Sub
+
+    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
+        exportitem()
+    End Sub
+
+    Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
+        deletenode()
+
+    End Sub
+
+    Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
+        deleteitem()
+
+    End Sub
+
+
+    Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
+        cutnode()
+
+    End Sub
+
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+        pastenode()
+    End Sub
+
+    Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
+        cut_item()
+    End Sub
+
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
+        copyitem()
+    End Sub
+
+    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
+        pasteitem()
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        loadfolder()
+
+    End Sub
+
+    Private Sub RootFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RootFolderToolStripMenuItem.Click
+        creatrootnode()
+    End Sub
+
+    Private Sub SunFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SunFolderToolStripMenuItem.Click
+        creatsubnode()
+
+    End Sub
+
+    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
+        clearitem()
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        AboutBox1.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton13.Click
+        Dim current_node As TreeNode
+        Dim drv As DataRowView
+        Dim searchname As String = ToolStripTextBox1.Text
+        findnode(searchname)
+
+        Try
+            drv = bsnodefind.Current()
+            Dim result As TreeNode() = TreeView1.Nodes.Find(drv.Row("key"), True)
+            Dim r As TreeNode
+
+            For Each r In result
+                current_node = r
+            Next
+
+
+            TreeView1.SelectedNode = current_node
+            nodedetail(drv.Row("key"))
+        Catch ex As Exception
+
+        End Try
+        If bsnodefind.Count > 0 Then
+            beginchange = True
+        Else
+            beginchange = False
+
+        End If
+
+    End Sub
+    Private Sub findnode(ByVal searchnodename As String)
+        bsnodefind.Filter = "name like '%" & Replace(searchnodename, "'", "''") & "%'"
+
+    End Sub
+
+    Private Sub bsnodefind_CurrentItemChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles bsnodefind.CurrentItemChanged
+        If beginchange = False Then
+            Exit Sub
+        End If
+
+        Dim current_node As TreeNode
+        Dim drv As DataRowView
+
+        Try
+            drv = bsnodefind.Current()
+            Dim result As TreeNode() = TreeView1.Nodes.Find(drv.Row("key"), True)
+            Dim r As TreeNode
+
+            For Each r In result
+                current_node = r
+            Next
+
+            TreeView1.SelectedNode = current_node
+            nodedetail(drv.Row("key"))
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub BackupDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupDatabaseToolStripMenuItem.Click
+
+        If Sd1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+            Exit Sub
+        End If
+
+        My.Computer.FileSystem.CopyFile(Application.StartupPath & "\" & "node1.mdb", Sd1.FileName, True)
+
+    End Sub
+
+    Private Sub RestorDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestorDatabaseToolStripMenuItem.Click
+        If od1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+            Exit Sub
+        End If
+        If MsgBox("This operation can overload current database,are you sure?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+            Exit Sub
+        End If
+
+        My.Computer.FileSystem.CopyFile(od1.FileName, Application.StartupPath & "\" & "node1.mdb", True)
+        MsgBox("The software will be shutdown to reload the database,please start it again later.")
+        Me.Close()
+
+    End Sub
+
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
+        Dim p As New ProcessStartInfo
+        p.FileName = Application.StartupPath & "\Virtual_folder.htm"
+        p.UseShellExecute = True
+        Dim proc As Process = Process.Start(p)
+
+    End Sub
+    Private Sub RegisterToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterToolStripMenuItem1.Click
+        Formzhuce.ShowDialog()
+
+    End Sub
+
+    Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+
+    End Sub
+
+    Private Sub RegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterToolStripMenuItem.Click
+
+    End Sub
+End Class
