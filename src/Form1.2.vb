@@ -75,7 +75,6 @@ Partial Public Class Form1
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim c4 As DataRowView
-        Dim i As Integer
         If Not select_node Then
             MsgBox("please select a node first!")
         Else
@@ -93,37 +92,58 @@ Partial Public Class Form1
             bsnode.EndEdit()
             NodeTableAdapter.Update(Node1DataSet1.node)
             NodeTableAdapter.Fill(Node1DataSet1.node)
-            TreeView1.Nodes.Clear()
-            depth = 0
-            ' Sorting by depth adds every parent before its children, so the Find on father below
-            ' can succeed.
-            bsnode.Sort = "depth"
-            bsnode.MoveFirst()
-            For i = 1 To bsnode.Count
-                c4 = bsnode.Current
-                ' "root" in father marks a top-level category.
-                If c4.Row("father") = "root" Then
-                    TreeView1.Nodes.Add(c4.Row("key"), c4.Row("name"))
-                    TreeView1.Nodes.Item(TreeView1.Nodes.Count - 1).Tag = c4.Row("key")
-                Else
-                    tnode = TreeView1.Nodes.Find(c4.Row("father"), True)
-                    ' A row whose father is not in the tree is skipped. This applies to children
-                    ' of the category just deleted, which stay in the table but are no longer
-                    ' shown.
-                    If tnode.Length = 0 Then
-                    Else
-                        parentNode = tnode(0)
-                        parentNode.Nodes.Add(c4.Row("key"), c4.Row("name"))
-                        parentNode.Nodes.Item(parentNode.Nodes.Count - 1).Tag = c4.Row("key")
-                    End If
-                End If
-                TreeView1.EndUpdate()
-                bsnode.MoveNext()
-            Next
-            TreeView1.EndUpdate()
+            drawtree()
             select_node = False
         End If
 
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        NodeTableAdapter.Fill(Node1DataSet1.node)
+        FileTableAdapter.Fill(Node1DataSet1.file)
+        drawtree()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        drawtree()
+    End Sub
+
+    ''' <summary>
+    ''' Draws the tree from the node table, as at start, on redraw and after a delete.
+    ''' </summary>
+    Private Sub drawtree()
+        Dim c4 As DataRowView
+        Dim i As Integer
+        Dim tnode As TreeNode()
+        Dim parentNode As TreeNode
+        TreeView1.Nodes.Clear()
+        depth = 0
+        ' Sorting by depth adds every parent before its children, so the Find on father below
+        ' can succeed.
+        bsnode.Sort = "depth"
+        bsnode.MoveFirst()
+        For i = 1 To bsnode.Count
+            c4 = bsnode.Current
+            ' "root" in father marks a top-level category.
+            If c4.Row("father") = "root" Then
+                TreeView1.Nodes.Add(c4.Row("key"), c4.Row("name"))
+                TreeView1.Nodes.Item(TreeView1.Nodes.Count - 1).Tag = c4.Row("key")
+            Else
+                tnode = TreeView1.Nodes.Find(c4.Row("father"), True)
+                ' A row whose father is not in the tree is skipped. This applies to children
+                ' of the category just deleted, which stay in the table but are no longer
+                ' shown.
+                If tnode.Length = 0 Then
+                Else
+                    parentNode = tnode(0)
+                    parentNode.Nodes.Add(c4.Row("key"), c4.Row("name"))
+                    parentNode.Nodes.Item(parentNode.Nodes.Count - 1).Tag = c4.Row("key")
+                End If
+            End If
+            TreeView1.EndUpdate()
+            bsnode.MoveNext()
+        Next
+        TreeView1.EndUpdate()
     End Sub
 
     Private Sub load_folder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles load_folder.Click
@@ -153,7 +173,7 @@ Partial Public Class Form1
                 ' InStrRev is 1-based, so Substring(pos) starts just after the last "\". For
                 ' "C:\data\docs" pos is 8 and filename is "docs". For a drive root such as "C:\"
                 ' the name comes out empty.
-                pos = InStrRev(fd.SelectedPath, "\")
+                pos = InStrRev(fd.SelectedPath, IO.Path.DirectorySeparatorChar)
                 If pos = 0 Then
                     filename = fd.SelectedPath
                 Else
@@ -198,7 +218,7 @@ Partial Public Class Form1
                     c1.Row("path") = fd.SelectedPath
                     c1.Row("loadtime") = Now
                     c1.Row("url") = fd.SelectedPath
-                    pos = InStrRev(fd.SelectedPath, "\")
+                    pos = InStrRev(fd.SelectedPath, IO.Path.DirectorySeparatorChar)
                     If pos = 0 Then
                         filename = fd.SelectedPath
                     Else

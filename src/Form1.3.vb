@@ -37,7 +37,7 @@ Partial Public Class Form1
                     ' InStrRev is 1-based and Substring is 0-based. For "C:\a\b.txt", p = 5, the
                     ' directory is Substring(0, 4) = "C:\a" and the name is Substring(5, 5) =
                     ' "b.txt".
-                    p = InStrRev(filename, "\")
+                    p = InStrRev(filename, IO.Path.DirectorySeparatorChar)
                     Dim tmp1 As String
                     Dim tmp2 As String
                     tmp1 = filename.Substring(0, p - 1)
@@ -87,7 +87,7 @@ Partial Public Class Form1
                         rownote1.Row("loadtime") = Now()
                         rownote1.Row("url") = filename
 
-                        p = InStrRev(filename, "\")
+                        p = InStrRev(filename, IO.Path.DirectorySeparatorChar)
                         Dim tmp1 As String
                         Dim tmp2 As String
                         tmp1 = filename.Substring(0, p - 1)
@@ -159,9 +159,9 @@ Partial Public Class Form1
         Else
             sorting = True
         End If
-        ' Columns 0 and 3 use ListViewItemComparer1 and all other columns use
-        ' ListViewItemComparer.
-        If e.Column = 3 Or e.Column = 0 Then
+        ' Columns 2 (size) and 3 use ListViewItemComparer1, which compares numbers, and all other
+        ' columns use ListViewItemComparer.
+        If e.Column = 3 Or e.Column = 2 Then
             ListView1.ListViewItemSorter = New ListViewItemComparer1(e.Column)
         Else : ListView1.ListViewItemSorter = New ListViewItemComparer(e.Column)
         End If
@@ -181,7 +181,7 @@ Partial Public Class Form1
 
 
         Else
-            selection = ListView1.SelectedItems(0).SubItems(1).Text + "\" + ListView1.SelectedItems(0).Text
+            selection = ListView1.SelectedItems(0).SubItems(1).Text + IO.Path.DirectorySeparatorChar + ListView1.SelectedItems(0).Text
         End If
         Try
             System.Diagnostics.Process.Start(selection)
@@ -218,7 +218,7 @@ Partial Public Class Form1
                 Try
                     ' UICancelOption.DoNothing makes cancelling the copy dialog return quietly
                     ' instead of throwing.
-                    My.Computer.FileSystem.CopyFile(ite.SubItems(1).Text + "\" + ite.SubItems(0).Text, outpath + "\" + ite.SubItems(0).Text, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+                    FileIO.FileSystem.CopyFile(ite.SubItems(1).Text + "\" + ite.SubItems(0).Text, outpath + "\" + ite.SubItems(0).Text, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
                 Catch ex As Exception
                     MsgBox("fail!")
                 End Try
@@ -246,7 +246,7 @@ Partial Public Class Form1
             For Each ite As System.Windows.Forms.ListViewItem In ListView1.SelectedItems   'solve multi selected items
                 If ite.SubItems(2).Text = "" Then    'Set path of the find item
                     path = ite.SubItems(1).Text
-                Else : path = ite.SubItems(1).Text + "\" + ite.SubItems(0).Text
+                Else : path = ite.SubItems(1).Text + IO.Path.DirectorySeparatorChar + ite.SubItems(0).Text
                 End If
                 bsfile.Position = bsfile.Find("url", path) 'find item
                 rowfile = bsfile.Current
@@ -299,7 +299,7 @@ Partial Public Class Form1
             If ite.SubItems(2).Text = "" Then
                 copys(i) = ite.SubItems(1).Text
             Else
-                copys(i) = ite.SubItems(1).Text + "\" + ite.SubItems(0).Text
+                copys(i) = ite.SubItems(1).Text + IO.Path.DirectorySeparatorChar + ite.SubItems(0).Text
             End If
             ite.BackColor = Color.Salmon
 

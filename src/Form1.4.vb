@@ -54,7 +54,7 @@ Partial Public Class Form1
                 If c.SubItems(2).Text = "" Then
                     tempcut = c.SubItems(1).Text
                 Else
-                    tempcut = c.SubItems(1).Text & "\" & c.SubItems(0).Text
+                    tempcut = c.SubItems(1).Text & IO.Path.DirectorySeparatorChar & c.SubItems(0).Text
                 End If
                 bsfile.Position = bsfile.Find("url", tempcut)
                 datacrow = bsfile.Current
@@ -101,7 +101,7 @@ Partial Public Class Form1
             If listitem.SubItems(2).Text = "" Then
                 copys(m) = listitem.SubItems(1).Text
             Else
-                copys(m) = listitem.SubItems(1).Text & "\" & listitem.SubItems(0).Text
+                copys(m) = listitem.SubItems(1).Text & IO.Path.DirectorySeparatorChar & listitem.SubItems(0).Text
             End If
             listitem.BackColor = Color.Silver
             m += 1
@@ -148,7 +148,7 @@ Partial Public Class Form1
             oldpos = TreeView1.SelectedNode.Index
             'treeview
             nodecut.Remove()
-            TreeView1.Nodes.Insert(oldpos - 1, nodecut)
+            TreeView1.Nodes.Insert(Math.Max(oldpos - 1, 0), nodecut)
             'dataset
             bsnode.Position = bsnode.Find("key", nodecut.Tag)
             datacrow = bsnode.Current
@@ -165,7 +165,7 @@ Partial Public Class Form1
                 tempnode = TreeView1.SelectedNode.Parent
                 'treeview 
                 nodecut.Remove()
-                tempnode.Nodes.Insert(oldpos - 1, nodecut)
+                tempnode.Nodes.Insert(Math.Max(oldpos - 1, 0), nodecut)
                 'dataset
                 Dim depthpar As Integer
                 bsnode.Position = bsnode.Find("key", TreeView1.SelectedNode.Tag)
@@ -206,14 +206,14 @@ Partial Public Class Form1
     End Sub
     Private Sub clearitem()
         Dim listitem As ListViewItem
-        For Each listitem In ListView1.Items
+        For Each listitem In New ArrayList(ListView1.Items)
             ' Only entries drawn in BurlyWood are cleared. The whole file row is removed, so the
             ' entry leaves every folder.
             If listitem.ForeColor = Color.BurlyWood Then
                 If listitem.SubItems(2).Text = "" Then
                     bsfile.Position = bsfile.Find("url", listitem.SubItems(1).Text)
                 Else
-                    bsfile.Position = bsfile.Find("url", listitem.SubItems(1).Text & "\" & listitem.SubItems(0).Text)
+                    bsfile.Position = bsfile.Find("url", listitem.SubItems(1).Text & IO.Path.DirectorySeparatorChar & listitem.SubItems(0).Text)
                 End If
                 bsfile.RemoveCurrent()
                 listitem.Remove()
@@ -245,11 +245,11 @@ Partial Public Class Form1
         Dim c As ListViewItem
         ' Only files listed in the view are detached from the deleted folder. Files that belong to
         ' no other folder lose their rows.
-        For Each c In ListView1.Items
+        For Each c In New ArrayList(ListView1.Items)
             If c.SubItems(2).Text = "" Then
                 tempcut = c.SubItems(1).Text
             Else
-                tempcut = c.SubItems(1).Text & "\" & c.SubItems(0).Text
+                tempcut = c.SubItems(1).Text & IO.Path.DirectorySeparatorChar & c.SubItems(0).Text
             End If
             bsfile.Position = bsfile.Find("url", tempcut)
             datacrow = bsfile.Current
@@ -275,7 +275,7 @@ Partial Public Class Form1
         NodeTableAdapter.Fill(Node1DataSet1.node)
     End Sub
 
-    Private Sub AddSubNodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddSubNodeToolStripMenuItem.Click
+    Private Sub AddSubNodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddSubNodeToolStripMenuItem.Click, Button3.Click
         creatsubnode()
     End Sub
     Private Sub creatsubnode()
@@ -385,7 +385,7 @@ Partial Public Class Form1
         NodeTableAdapter.Fill(Node1DataSet1.node)
     End Sub
 
-    Private Sub AddRootNodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddRootNodeToolStripMenuItem.Click
+    Private Sub AddRootNodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddRootNodeToolStripMenuItem.Click, Button1.Click
         creatrootnode()
     End Sub
     Private Sub creatrootnode()

@@ -42,7 +42,7 @@ Partial Public Class Form1
                 Dim index As Integer
                 ' InStrRev gives the 1-based position of the last "\". For "C:\a\b.txt" it is 5,
                 ' so the path is "C:\a" and the name is "b.txt".
-                index = InStrRev(filename, "\")
+                index = InStrRev(filename, IO.Path.DirectorySeparatorChar)
                 Dim mypath, name As String
                 mypath = filename.Substring(0, index - 1)
                 name = filename.Substring(index, filename.Length - index)
@@ -81,7 +81,7 @@ Partial Public Class Form1
                 myview.Row.Item("loadtime") = Now
                 myview.Row.Item("url") = filename
                 Dim index As Integer
-                index = InStrRev(filename, "\")
+                index = InStrRev(filename, IO.Path.DirectorySeparatorChar)
                 Dim mypath, name As String
                 mypath = filename.Substring(0, index - 1)
                 name = filename.Substring(index, filename.Length - index)
@@ -155,7 +155,7 @@ Partial Public Class Form1
             Dim index As Integer
             ' For a drive root such as "C:\", the last "\" is at 3, the name is empty and mypath
             ' is "C", which then fills the filename column. For "C:\a\b" the name is "b".
-            index = InStrRev(fd.SelectedPath, "\")
+            index = InStrRev(fd.SelectedPath, IO.Path.DirectorySeparatorChar)
             Dim mypath, name As String
             ' A path with no "\" keeps the whole path as the name.
             If index = 0 Then
@@ -207,7 +207,7 @@ Partial Public Class Form1
             myview.Row.Item("loadtime") = Now
             myview.Row.Item("url") = fd.SelectedPath
             Dim index As Integer
-            index = InStrRev(fd.SelectedPath, "\")
+            index = InStrRev(fd.SelectedPath, IO.Path.DirectorySeparatorChar)
             Dim mypath, name As String
             If index = 0 Then
                 name = fd.SelectedPath

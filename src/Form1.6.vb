@@ -278,7 +278,18 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+        nodedetail(e.Node.Tag)
+    End Sub
 
+    Private Sub TreeView1_AfterLabelEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles TreeView1.AfterLabelEdit
+        ' Label is Nothing when the edit is cancelled or leaves the name unchanged.
+        If e.Label Is Nothing Then Exit Sub
+        bsnode.Position = bsnode.Find("key", e.Node.Tag)
+        Dim datarow As DataRowView = bsnode.Current
+        datarow.Row("name") = e.Label
+        bsnode.EndEdit()
+        NodeTableAdapter.Update(Node1DataSet1.node)
+        NodeTableAdapter.Fill(Node1DataSet1.node)
     End Sub
 
     Private Sub RegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterToolStripMenuItem.Click
