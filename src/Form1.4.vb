@@ -236,7 +236,6 @@ Partial Public Class Form1
         Dim datacrow2 As DataRowView
         Dim delnode As TreeNode = TreeView1.SelectedNode
         If delnode Is Nothing Then Exit Sub
-        delnode.Remove()
         ' The node row is found before the loop, and the loop reads bsnode.Current on every pass
         ' without moving it.
         bsnode.Position = bsnode.Find("key", delnode.Tag)
@@ -273,6 +272,7 @@ Partial Public Class Form1
         bsnode.EndEdit()
         NodeTableAdapter.Update(Node1DataSet1.node)
         NodeTableAdapter.Fill(Node1DataSet1.node)
+        delnode.Remove()
     End Sub
 
     Private Sub AddSubNodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddSubNodeToolStripMenuItem.Click, Button3.Click
@@ -365,6 +365,7 @@ Partial Public Class Form1
         TreeView1.EndUpdate()
         Application.DoEvents()
         bsnode.AddNew()
+        bsnode.MoveLast()
         datarow = bsnode.Current
         datarow.Row("creattime") = Now()
         datarow.Row("changetime") = Now()
@@ -411,6 +412,7 @@ Partial Public Class Form1
         TreeView1.Nodes(TreeView1.Nodes.Count - 1).Tag = dbkey
         TreeView1.EndUpdate()
         bsnode.AddNew()
+        bsnode.MoveLast()
         datarow = bsnode.Current
         datarow.Row("name") = "new folder"
         datarow.Row("creattime") = Now()

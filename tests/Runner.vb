@@ -63,10 +63,39 @@ Module Runner
 
     ''' <summary>Opens the main window as the program's start does.</summary>
     Function Start() As Form1
+        ' The program's module state starts empty, as in a new process.
+        For Each field As FieldInfo In GetType(Form1).Assembly.GetType("virtual_folder.Module1").GetFields()
+            field.SetValue(Nothing, Nothing)
+        Next
         Dim form As New Form1()
         form.Show()
         Application.DoEvents()
         Return form
+    End Function
+
+    ''' <summary>
+    ''' Runs a test that touches the trial files (ci.dll, sor.dll, pai.dll) from a state with none of
+    ''' them, and leaves them as it found them.
+    ''' </summary>
+    Sub WithoutTrialFiles(ByVal test As Action)
+        Dim saved As New Dictionary(Of String, Byte())
+        For Each name As String In {"ci.dll", "sor.dll", "pai.dll"}
+            Dim file As String = TrialFile(name)
+            saved(file) = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), Nothing)
+            IO.File.Delete(file)
+        Next
+        Try
+            test()
+        Finally
+            For Each pair In saved
+                IO.File.Delete(pair.Key)
+                If pair.Value IsNot Nothing Then IO.File.WriteAllBytes(pair.Key, pair.Value)
+            Next
+        End Try
+    End Sub
+
+    Function TrialFile(ByVal name As String) As String
+        Return Environment.SystemDirectory & "\" & name
     End Function
 
     Sub Check(ByVal condition As Boolean, ByVal what As String)
@@ -133,7 +162,7 @@ Module Runner
 
     ''' <summary>A step that types into a file dialog's "File name:" box.</summary>
     Function FileName(ByVal text As String) As Action(Of Form)
-        Return Sub(f) Find(f, Function(c) TypeOf c Is ComboBox AndAlso c.Parent Is f AndAlso c.Visible AndAlso c.TabIndex >= 0 AndAlso Not CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDownList).Text = text
+        Return Sub(f) Find(f, Function(c) TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList).Text = text
     End Function
 
 End Module
