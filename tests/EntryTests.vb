@@ -58,6 +58,10 @@ Module EntryTests
         Click(form.ToolStripButton1)
         Check(Sql("select filename || '|' || filesize || '|' || key from file where url = ?", docs).SequenceEqual({"docs||@1@"}), "a folder row with no size")
         Check(Listed(form) = "docs" AndAlso form.ListView1.Items(0).SubItems(2).Text = "", "listed with an empty size")
+        form.fd.SelectedPath = IO.Directory.CreateDirectory(IO.Path.Combine(folder, "more")).FullName
+        Answer(Press("OK"))
+        Click(form.ToolStripButton1)
+        Check(Listed(form) = "docs,more" AndAlso Sql("select filename from file where filesize = ''").SequenceEqual({"docs", "more"}), "a second folder")
     End Sub
 
     Public Sub J13_Export()
@@ -80,17 +84,18 @@ Module EntryTests
 
     Public Sub J14_DeleteEntries()
         Dim folder As String = NewDatabase()
+        FolderTests.AddEntry(NewFile(folder, "w.txt"), "@2@")
         FolderTests.AddEntry(NewFile(folder, "x.txt"), "@1@2@")
         Dim form As Form1 = StartInA()
         SelectAll(form)
         Answer(Press("Yes"))
         Click(form.ToolStripButton12)
-        Check(Sql("select key from file").SequenceEqual({"@2@"}) AndAlso Listed(form) = "", "A left the entry")
+        Check(Sql("select key from file").SequenceEqual({"@2@", "@2@"}) AndAlso Listed(form) = "", "A left the entry")
         SelectFolder(form, "2")
-        SelectAll(form)
+        form.ListView1.Items(1).Selected = True
         Answer(Press("Yes"))
         Click(form.ToolStripButton12)
-        Check(Sql("select count(*) from file")(0) = "0", "the row gone with its last folder")
+        Check(Sql("select filename from file").SequenceEqual({"w.txt"}), "the row gone with its last folder")
     End Sub
 
     Public Sub J15_CopyAndPasteEntries()

@@ -5,6 +5,8 @@ Imports Mono.Data.Sqlite
 
 Module Runner
 
+    Private ReadOnly answered As New List(Of Form)
+
     Function Main() As Integer
         Dim passed, failed As Integer
         For Each t As Type In GetType(Runner).Assembly.GetTypes()
@@ -18,9 +20,14 @@ Module Runner
                     failed += 1
                     Console.WriteLine("FAIL " & t.Name & "." & m.Name & ": " & ex.InnerException.ToString())
                 Finally
-                    For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+                    ' Answered dialogs are disposed too: Mono's finalizer of an owned form can
+                    ' throw when its owner's font was finalized first.
+                    For Each f As Form In answered.Concat(Application.OpenForms.Cast(Of Form)).ToList()
                         f.Dispose()
                     Next
+                    answered.Clear()
+                    GC.Collect()
+                    GC.WaitForPendingFinalizers()
                 End Try
             Next
         Next
@@ -121,6 +128,7 @@ Module Runner
                                    For Each f As Form In Application.OpenForms
                                        If before.Contains(f) OrElse Not f.Visible Then Continue For
                                        timer.Stop()
+                                       answered.Add(f)
                                        shown.AddRange(Texts(f))
                                        For Each [step] In steps
                                            [step](f)
