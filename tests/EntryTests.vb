@@ -136,10 +136,10 @@ Module EntryTests
 
     Public Sub J18_ClearMissingEntries()
         Dim folder As String = NewDatabase()
+        FolderTests.AddEntry(NewFile(folder, "here.txt"), "@1@")
         For i As Integer = 1 To 4
             FolderTests.AddEntry(IO.Path.Combine(folder, "gone" & i), "@1@2@")
         Next
-        FolderTests.AddEntry(NewFile(folder, "here.txt"), "@1@")
         Dim form As Form1 = StartInA()
         Click(form.ClearItemsNotExitToolStripMenuItem)
         Check(Sql("select filename from file").SequenceEqual({"here.txt"}) AndAlso Listed(form) = "here.txt", "only the missing removed")
