@@ -98,12 +98,17 @@ Module EntryTests
         Check(Sql("select filename from file").SequenceEqual({"w.txt"}), "the row gone with its last folder")
     End Sub
 
-    Public Sub J15_CopyAndPasteEntries()
+    Function StartWithTwoSelected() As Form1
         Dim folder As String = NewDatabase()
         FolderTests.AddEntry(NewFile(folder, "x.txt"), "@1@")
         FolderTests.AddEntry(NewFile(folder, "y.txt"), "@1@")
         Dim form As Form1 = StartInA()
         SelectAll(form)
+        Return form
+    End Function
+
+    Public Sub J15_CopyAndPasteEntries()
+        Dim form As Form1 = StartWithTwoSelected()
         Click(form.ToolStripButton4)
         SelectFolder(form, "2")
         Click(form.ToolStripButton11)
@@ -111,11 +116,7 @@ Module EntryTests
     End Sub
 
     Public Sub J16_CutAndPasteEntries()
-        Dim folder As String = NewDatabase()
-        FolderTests.AddEntry(NewFile(folder, "x.txt"), "@1@")
-        FolderTests.AddEntry(NewFile(folder, "y.txt"), "@1@")
-        Dim form As Form1 = StartInA()
-        SelectAll(form)
+        Dim form As Form1 = StartWithTwoSelected()
         Click(form.ToolStripButton10)
         SelectFolder(form, "2")
         Click(form.ToolStripButton11)
