@@ -101,6 +101,9 @@ Partial Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         NodeTableAdapter.Fill(Node1DataSet1.node)
         FileTableAdapter.Fill(Node1DataSet1.file)
+        ' Mono sizes a ToolStrip text box to its text, so the search box keeps the designer's
+        ' width only as a minimum.
+        ToolStripTextBox1.TextBox.MinimumSize = New Size(100, 0)
         drawtree()
     End Sub
 

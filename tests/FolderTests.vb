@@ -124,6 +124,7 @@ Module FolderTests
         AddFolder("3", "apple two", "2", 1)
         AddEntry(IO.Path.Combine(folder, "seed"), "@3@")
         Dim form As Form1 = Start()
+        Check(form.ToolStripTextBox1.Width >= 100, "the search box wide enough to type in")
         form.ToolStripTextBox1.Text = "apple"
         Click(form.ToolStripButton13)
         Check(form.BindingNavigatorCountItem.Text = "of 2" AndAlso form.TreeView1.SelectedNode.Text = "apple one", "two hits, the first selected")
