@@ -88,6 +88,8 @@ Partial Public Class Form1
             bsnode.Position = bsnode.Find("key", parentNode.Tag)
             c4 = bsnode.Current
             c4.Delete()
+            deletesubnodes(parentNode)
+            FileTableAdapter.Update(Node1DataSet1.file)
             bsnode.MoveFirst()
             bsnode.EndEdit()
             NodeTableAdapter.Update(Node1DataSet1.node)
@@ -133,9 +135,7 @@ Partial Public Class Form1
                 TreeView1.Nodes.Item(TreeView1.Nodes.Count - 1).Tag = c4.Row("key")
             Else
                 tnode = TreeView1.Nodes.Find(c4.Row("father"), True)
-                ' A row whose father is not in the tree is skipped. This applies to children
-                ' of the category just deleted, which stay in the table but are no longer
-                ' shown.
+                ' A row whose father is not in the tree is skipped.
                 If tnode.Length = 0 Then
                 Else
                     parentNode = tnode(0)
@@ -180,7 +180,7 @@ Partial Public Class Form1
                 If pos = 0 Then
                     filename = fd.SelectedPath
                 Else
-                    path = fd.SelectedPath.Substring(0, pos - 2)
+                    path = fd.SelectedPath.Substring(0, Math.Max(pos - 2, 0))
                     filename = fd.SelectedPath.Substring(pos, fd.SelectedPath.Length - pos)
                 End If
 
@@ -225,7 +225,7 @@ Partial Public Class Form1
                     If pos = 0 Then
                         filename = fd.SelectedPath
                     Else
-                        path = fd.SelectedPath.Substring(0, pos - 2)
+                        path = fd.SelectedPath.Substring(0, Math.Max(pos - 2, 0))
                         filename = fd.SelectedPath.Substring(pos, fd.SelectedPath.Length - pos)
                     End If
                     c1.Row("path") = fd.SelectedPath
@@ -247,6 +247,9 @@ Partial Public Class Form1
                         ' unless already listed, so "@1@" becomes "@1@7@".
                         If InStr(c1.Row("key"), "@" & c4.Row("key") & "@") = 0 Then
                             c1.Row("key") = c1.Row("key") & c4.Row("key") & "@"
+                        Else
+                            ' Already in this node and listed, so it is not listed twice.
+                            Exit Sub
                         End If
                     Catch ex As Exception
                         c1.Row("key") = "@" & c4.Row("key") & "@"

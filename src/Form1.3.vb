@@ -64,8 +64,7 @@ Partial Public Class Form1
                     ' table from it.
                     FileTableAdapter.Update(Node1DataSet1.file)
                     FileTableAdapter.Fill(Node1DataSet1.file)
-                    Me.Cursor = Cursors.Default
-                    Exit Sub
+                    Continue For
                 Else
 
                     bsfile.MoveFirst()

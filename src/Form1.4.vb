@@ -14,6 +14,8 @@ Partial Public Class Form1
         bsfile.MoveFirst()
         Dim str As String
         For Each str In copys
+            ' An entry deleted since the copy or cut has no row, and Find gives -1.
+            If bsfile.Find("url", str) < 0 Then Continue For
             bsfile.Position = bsfile.Find("url", str)
             datacrow = bsnode.Current
             datacrow2 = bsfile.Current
@@ -43,9 +45,10 @@ Partial Public Class Form1
         For Each listitem In ListView1.Items
             listitem.BackColor = Nothing
         Next
-        ' From here on the node cursor is on the source folder of the cut, not the paste target.
+        ' From here on the node cursor is on the source folder of the cut, not the paste target. A
+        ' paste back into the source folder leaves the cut waiting.
         bsnode.Position = cutfilenode
-        If cutorcopy = True Then
+        If cutorcopy = True And cutfilenode <> node_pos Then
             Dim tempcut As String
             Dim c As ListViewItem
             For Each c In cutitem
@@ -56,6 +59,7 @@ Partial Public Class Form1
                 Else
                     tempcut = c.SubItems(1).Text & IO.Path.DirectorySeparatorChar & c.SubItems(0).Text
                 End If
+                If bsfile.Find("url", tempcut) < 0 Then Continue For
                 bsfile.Position = bsfile.Find("url", tempcut)
                 datacrow = bsfile.Current
                 datacrow2 = bsnode.Current
@@ -74,6 +78,8 @@ Partial Public Class Form1
                 ' The cut item is taken off the list view as well.
                 c.Remove()
             Next
+            ' The cut is done, so nothing is left to paste.
+            copys = Nothing
 
             bsfile.EndEdit()
             FileTableAdapter.Update(Node1DataSet1.file)
@@ -236,6 +242,8 @@ Partial Public Class Form1
         Dim datacrow2 As DataRowView
         Dim delnode As TreeNode = TreeView1.SelectedNode
         If delnode Is Nothing Then Exit Sub
+        ' Set again when another folder is selected, during the delete or after it.
+        select_node = False
         ' The node row is found before the loop, and the loop reads bsnode.Current on every pass
         ' without moving it.
         bsnode.Position = bsnode.Find("key", delnode.Tag)
@@ -269,10 +277,32 @@ Partial Public Class Form1
         ' The node cursor is still on the deleted folder's row.
         datacrow = bsnode.Current
         datacrow.Delete()
+        deletesubnodes(delnode)
+        FileTableAdapter.Update(Node1DataSet1.file)
         bsnode.EndEdit()
         NodeTableAdapter.Update(Node1DataSet1.node)
         NodeTableAdapter.Fill(Node1DataSet1.node)
         delnode.Remove()
+    End Sub
+    ''' <summary>
+    ''' Deletes the rows of every folder under nodesp and takes each out of the entries' keys, as
+    ''' deletenode does for the listed entries. An entry left in no folder loses its row.
+    ''' </summary>
+    Private Sub deletesubnodes(ByVal nodesp As TreeNode)
+        Dim tempnode As TreeNode
+        For Each tempnode In nodesp.Nodes
+            deletesubnodes(tempnode)
+            bsnode.Position = bsnode.Find("key", tempnode.Tag)
+            bsnode.RemoveCurrent()
+            For Each filerow As DataRow In Node1DataSet1.file.Select()
+                Dim lishu As String = filerow("key").ToString.Replace("@" & tempnode.Tag & "@", "@")
+                If lishu = "@" Then
+                    filerow.Delete()
+                ElseIf lishu <> filerow("key").ToString Then
+                    filerow("key") = lishu
+                End If
+            Next
+        Next
     End Sub
 
     Private Sub AddSubNodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddSubNodeToolStripMenuItem.Click, Button3.Click
@@ -361,7 +391,7 @@ Partial Public Class Form1
         ' The node's Name is set to the key, so Nodes.Find(key) can find it here and in pastenode.
         TreeView1.SelectedNode.Nodes.Add(dbkey, "new folder1")
         TreeView1.SelectedNode.Nodes(TreeView1.SelectedNode.Nodes.Count - 1).Tag = dbkey
-        depth = depth + 1
+        depth = TreeView1.SelectedNode.Level + 1
         TreeView1.EndUpdate()
         Application.DoEvents()
         bsnode.AddNew()

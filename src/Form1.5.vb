@@ -161,7 +161,7 @@ Partial Public Class Form1
             If index = 0 Then
                 name = fd.SelectedPath
             Else
-                mypath = fd.SelectedPath.Substring(0, index - 2)
+                mypath = fd.SelectedPath.Substring(0, Math.Max(index - 2, 0))
                 name = fd.SelectedPath.Substring(index, fd.SelectedPath.Length - index)
             End If
             myview.Row.Item("path") = fd.SelectedPath
@@ -212,7 +212,7 @@ Partial Public Class Form1
             If index = 0 Then
                 name = fd.SelectedPath
             Else
-                mypath = fd.SelectedPath.Substring(0, index - 2)
+                mypath = fd.SelectedPath.Substring(0, Math.Max(index - 2, 0))
                 name = fd.SelectedPath.Substring(index, fd.SelectedPath.Length - index)
             End If
             myview.Row.Item("path") = fd.SelectedPath
@@ -237,6 +237,9 @@ Partial Public Class Form1
             Try
                 If InStr(view.Row("key"), "@" & nodeview.Row("key") & "@") = 0 Then
                     view.Row("key") = view.Row("key") & nodeview.Row("key") & "@"
+                Else
+                    ' Already in this node and listed; as with files, it is not listed twice.
+                    Exit Sub
                 End If
             Catch ex As Exception
                 ' As in the file case, a key that cannot be read or tested is replaced with this

@@ -212,7 +212,9 @@ Partial Public Class Form1
 
     End Sub
     Private Sub findnode(ByVal searchnodename As String)
-        bsnodefind.Filter = "name like '%" & Replace(searchnodename, "'", "''") & "%'"
+        ' Brackets, "*" and "%" are wildcards in a filter; each is wrapped in brackets to stand for
+        ' itself.
+        bsnodefind.Filter = "name like '%" & System.Text.RegularExpressions.Regex.Replace(Replace(searchnodename, "'", "''"), "[\[\]*%]", "[$0]") & "%'"
 
     End Sub
 

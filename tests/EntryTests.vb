@@ -24,9 +24,9 @@ Module EntryTests
         Return String.Join(",", form.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
     End Function
 
-    Sub LoadFiles(ByVal form As Form1, ByVal ParamArray files() As String)
+    Sub LoadFiles(ByVal button As Object, ByVal ParamArray files() As String)
         Answer(FileName(String.Join(" ", files.Select(Function(f) """" & f & """"))), Press("Open"))
-        Click(form.ToolStripDropDownButton3)
+        Click(button)
     End Sub
 
     Public Sub J10_LoadFiles()
@@ -38,15 +38,18 @@ Module EntryTests
         Click(empty.ToolStripDropDownButton3)
         Check(message.Contains("please select a node first"), "the message with no folder")
         Dim form As Form1 = StartInA()
-        LoadFiles(form, x, y)
+        LoadFiles(form.ToolStripDropDownButton3, x, y)
         Check(Sql("select filename || key || filesize from file order by idid").SequenceEqual({"x.txt@1@3", "y.txt@1@5"}), "two rows in A")
         Check(Listed(form) = "x.txt,y.txt", "both listed in A")
         SelectFolder(form, "2")
-        LoadFiles(form, x)
+        LoadFiles(form.ToolStripDropDownButton3, x)
         Check(Sql("select key from file where filename = 'x.txt'").SequenceEqual({"@1@2@"}) AndAlso Listed(form) = "x.txt", "x in A and B")
         SelectFolder(form, "1")
-        LoadFiles(form, x)
+        LoadFiles(form.ToolStripDropDownButton3, x)
         Check(Listed(form) = "x.txt,y.txt" AndAlso Sql("select count(*) from file")(0) = "2", "x listed once in A")
+        NewDatabase()
+        LoadFiles(StartInA().load_file, x, y)
+        Check(Sql("select filename from file order by idid").SequenceEqual({"x.txt", "y.txt"}), "the hidden load_file button loads both")
     End Sub
 
     Public Sub J11_LoadFolder()
@@ -62,6 +65,10 @@ Module EntryTests
         Answer(Press("OK"))
         Click(form.ToolStripButton1)
         Check(Listed(form) = "docs,more" AndAlso Sql("select filename from file where filesize = ''").SequenceEqual({"docs", "more"}), "a second folder")
+        form.fd.SelectedPath = "/" & folder.Split("/"c)(1)
+        Answer(Press("OK"))
+        Click(form.ToolStripButton1)
+        Check(Listed(form) = "docs,more," & folder.Split("/"c)(1), "a folder just below the root")
     End Sub
 
     Public Sub J13_Export()
@@ -118,11 +125,22 @@ Module EntryTests
     Public Sub J16_CutAndPasteEntries()
         Dim form As Form1 = StartWithTwoSelected()
         Click(form.ToolStripButton10)
+        Click(form.ToolStripButton11)
+        Check(Sql("select key from file").SequenceEqual({"@1@", "@1@"}) AndAlso Listed(form) = "x.txt,y.txt", "a paste back into A keeps them")
         SelectFolder(form, "2")
         Click(form.ToolStripButton11)
         Check(Sql("select key from file").SequenceEqual({"@2@", "@2@"}), "moved to B")
         SelectFolder(form, "1")
-        Check(Listed(form) = "", "gone from A")
+        Click(form.ToolStripButton11)
+        Check(Listed(form) = "" AndAlso Sql("select key from file").SequenceEqual({"@2@", "@2@"}), "gone from A, with nothing left to paste")
+        SelectFolder(form, "2")
+        form.ListView1.Items(0).Selected = True
+        Click(form.ToolStripButton10)
+        Answer(Press("Yes"))
+        Click(form.ToolStripButton12)
+        SelectFolder(form, "1")
+        Click(form.ToolStripButton11)
+        Check(Sql("select filename || key from file").SequenceEqual({"y.txt@2@"}) AndAlso Listed(form) = "", "a cut entry deleted before the paste moves no other")
     End Sub
 
     Public Sub J17_SelectAllEntries()

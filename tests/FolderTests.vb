@@ -41,7 +41,8 @@ Module FolderTests
                 form = Start()
                 form.TreeView1.SelectedNode = NodeOf(form, "1")
                 Click(form.SunFolderToolStripMenuItem)
-                Check(Sql("select name || father || depth from node order by id").SequenceEqual({"alpharoot0", "new folder111"}), "a sub row under alpha")
+                Click(form.SunFolderToolStripMenuItem)
+                Check(Sql("select name || father || depth from node order by id").SequenceEqual({"alpharoot0", "new folder111", "new folder111"}), "two sub rows under alpha")
                 Check(NodeOf(form, "1").Nodes(0).Text = "new folder1", "the sub folder in the tree")
             End Sub)
     End Sub
@@ -78,20 +79,31 @@ Module FolderTests
         AddFolder("1", "alpha", "root", 0)
         AddFolder("2", "beta", "root", 0)
         AddFolder("3", "gamma", "root", 0)
+        AddFolder("4", "child", "1", 1)
+        AddFolder("5", "grandchild", "4", 2)
+        AddFolder("6", "gamma's child", "3", 1)
         For i As Integer = 1 To 4
             AddEntry(IO.Path.Combine(folder, "only" & i), "@1@")
             AddEntry(IO.Path.Combine(folder, "shared" & i), "@2@1@")
         Next
+        AddEntry(IO.Path.Combine(folder, "below"), "@5@")
+        AddEntry(IO.Path.Combine(folder, "shared below"), "@5@2@4@")
         Dim form As Form1 = Start()
         form.TreeView1.SelectedNode = NodeOf(form, "1")
         Answer(Press("Yes"))
         Click(form.ToolStripButton14)
-        Check(Sql("select key from node").SequenceEqual({"2", "3"}), "alpha's row gone")
-        Check(Sql("select key from file").SequenceEqual({"@2@", "@2@", "@2@", "@2@"}), "entries detached, the lone ones gone")
+        Check(Sql("select key from node").SequenceEqual({"2", "3", "6"}), "alpha's and its sub folders' rows gone")
+        Check(Sql("select key from file").SequenceEqual({"@2@", "@2@", "@2@", "@2@", "@2@"}), "entries detached, the lone ones gone")
         Check(form.TreeView1.Nodes.Count = 2, "alpha gone from the tree")
         form.TreeView1.SelectedNode = NodeOf(form, "3")
         Click(form.Button4)
         Check(Sql("select key from node").SequenceEqual({"2"}) AndAlso form.TreeView1.Nodes.Count = 1, "deltree")
+        form.TreeView1.SelectedNode = NodeOf(form, "2")
+        Answer(Press("Yes"))
+        Click(form.ToolStripButton14)
+        Dim message As List(Of String) = Answer(Press("OK"))
+        Click(form.ToolStripButton1)
+        Check(message.Contains("please select a node first"), "no folder selected once the last is gone")
     End Sub
 
     Public Sub J8_CutAndPasteFolder()
@@ -122,6 +134,7 @@ Module FolderTests
         AddFolder("1", "apple one", "root", 0)
         AddFolder("2", "pear", "root", 0)
         AddFolder("3", "apple two", "2", 1)
+        AddFolder("4", "notes [old]", "root", 0)
         AddEntry(IO.Path.Combine(folder, "seed"), "@3@")
         Dim form As Form1 = Start()
         Check(form.ToolStripTextBox1.Width >= 100, "the search box wide enough to type in")
@@ -131,6 +144,9 @@ Module FolderTests
         Click(form.BindingNavigatorMoveNextItem)
         Check(form.TreeView1.SelectedNode.Text = "apple two", "the second hit selected")
         Check(form.ListView1.Items.Count = 1 AndAlso form.ListView1.Items(0).Text = "seed", "its entries listed")
+        form.ToolStripTextBox1.Text = "s [o"
+        Click(form.ToolStripButton13)
+        Check(form.TreeView1.SelectedNode.Text = "notes [old]", "a bracket searched as itself")
     End Sub
 
 End Module
