@@ -414,6 +414,8 @@ Partial Public Class Form1
         TreeView1.SelectedNode.Expand()
         NodeTableAdapter.Update(Node1DataSet1.node)
         NodeTableAdapter.Fill(Node1DataSet1.node)
+        ' Sorting by id moved the rows, so the selected folder's position is found again.
+        node_pos = bsnode.Find("key", TreeView1.SelectedNode.Tag)
     End Sub
 
     Private Sub AddRootNodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddRootNodeToolStripMenuItem.Click, Button1.Click
