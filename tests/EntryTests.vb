@@ -29,7 +29,7 @@ Module EntryTests
         Click(button)
     End Sub
 
-    Public Sub J10_LoadFiles()
+    Public Sub LoadSeveralFiles()
         Dim folder As String = NewDatabase()
         Dim x As String = NewFile(folder, "x.txt", 3)
         Dim y As String = NewFile(folder, "y.txt", 5)
@@ -52,7 +52,7 @@ Module EntryTests
         Check(Sql("select filename from file order by idid").SequenceEqual({"x.txt", "y.txt"}), "the hidden load_file button loads both")
     End Sub
 
-    Public Sub J11_LoadFolder()
+    Public Sub LoadFolder()
         Dim folder As String = NewDatabase()
         Dim docs As String = IO.Directory.CreateDirectory(IO.Path.Combine(folder, "docs")).FullName
         Dim form As Form1 = StartInA()
@@ -71,7 +71,7 @@ Module EntryTests
         Check(Listed(form) = "docs,more," & folder.Split("/"c)(1), "a folder just below the root")
     End Sub
 
-    Public Sub J13_Export()
+    Public Sub Export()
         Dim folder As String = NewDatabase()
         Dim docs As String = IO.Directory.CreateDirectory(IO.Path.Combine(folder, "docs")).FullName
         NewFile(docs, "inner.txt")
@@ -89,7 +89,7 @@ Module EntryTests
         Check(IO.File.Exists(IO.Path.Combine(folder, "out", "docs", "inner.txt")), "the folder copied")
     End Sub
 
-    Public Sub J14_DeleteEntries()
+    Public Sub DeleteEntries()
         Dim folder As String = NewDatabase()
         FolderTests.AddEntry(NewFile(folder, "w.txt"), "@2@")
         FolderTests.AddEntry(NewFile(folder, "x.txt"), "@1@2@")
@@ -114,7 +114,7 @@ Module EntryTests
         Return form
     End Function
 
-    Public Sub J15_CopyAndPasteEntries()
+    Public Sub CopyAndPasteEntries()
         Dim form As Form1 = StartWithTwoSelected()
         Click(form.ToolStripButton4)
         SelectFolder(form, "2")
@@ -122,7 +122,7 @@ Module EntryTests
         Check(Listed(form) = "x.txt,y.txt" AndAlso Sql("select key from file").SequenceEqual({"@1@2@", "@1@2@"}), "listed in both")
     End Sub
 
-    Public Sub J16_CutAndPasteEntries()
+    Public Sub CutAndPasteEntries()
         Dim form As Form1 = StartWithTwoSelected()
         Click(form.ToolStripButton10)
         Click(form.ToolStripButton11)
@@ -143,7 +143,7 @@ Module EntryTests
         Check(Sql("select filename || key from file").SequenceEqual({"y.txt@2@"}) AndAlso Listed(form) = "", "a cut entry deleted before the paste moves no other")
     End Sub
 
-    Public Sub J17_SelectAllEntries()
+    Public Sub SelectAllEntries()
         Dim folder As String = NewDatabase()
         For Each name As String In {"x", "y", "z"}
             FolderTests.AddEntry(IO.Path.Combine(folder, name), "@1@")
@@ -153,7 +153,7 @@ Module EntryTests
         Check(form.ListView1.SelectedItems.Count = 3, "all selected")
     End Sub
 
-    Public Sub J18_ClearMissingEntries()
+    Public Sub ClearMissingEntries()
         Dim folder As String = NewDatabase()
         FolderTests.AddEntry(NewFile(folder, "here.txt"), "@1@")
         For i As Integer = 1 To 4
@@ -164,7 +164,7 @@ Module EntryTests
         Check(Sql("select filename from file").SequenceEqual({"here.txt"}) AndAlso Listed(form) = "here.txt", "only the missing removed")
     End Sub
 
-    Public Sub J19_SortByColumn()
+    Public Sub SortByColumn()
         Dim folder As String = NewDatabase()
         FolderTests.AddEntry(IO.Path.Combine(folder, "b"), "@1@", "50")
         FolderTests.AddEntry(IO.Path.Combine(folder, "a"), "@1@", "1200")
@@ -179,7 +179,7 @@ Module EntryTests
         Check(Listed(form) = "a,b,c", "name by text")
     End Sub
 
-    Public Sub J20_ViewAsIconsOrDetails()
+    Public Sub ViewAsIconsOrDetails()
         NewDatabase()
         Dim form As Form1 = Start()
         Click(form.IconToolStripMenuItem)

@@ -17,7 +17,7 @@ Module FolderTests
         Return file
     End Function
 
-    Public Sub J3_CreateRootFolder()
+    Public Sub CreateRootFolder()
         NewDatabase()
         AddFolder("1", "alpha", "root", 0)
         Dim form As Form1 = Start()
@@ -28,7 +28,7 @@ Module FolderTests
         Check(Sql("select count(*) from node where father = 'root'")(0) = "3", "the hidden add button joined")
     End Sub
 
-    Public Sub J4_CreateSubFolderBehindTheTrialCheck()
+    Public Sub CreateSubFolderBehindTheTrialCheck()
         WithoutTrialFiles(
             Sub()
                 Dim folder As String = NewDatabase()
@@ -51,7 +51,7 @@ Module FolderTests
             End Sub)
     End Sub
 
-    Public Sub J5_SelectListsEntries()
+    Public Sub SelectListsEntries()
         Dim folder As String = NewDatabase()
         AddFolder("1", "alpha", "root", 0)
         AddFolder("2", "beta", "root", 0)
@@ -65,7 +65,7 @@ Module FolderTests
         Check(items(0).ForeColor <> Color.BurlyWood AndAlso items(1).ForeColor = Color.BurlyWood, "the missing file drawn BurlyWood")
     End Sub
 
-    Public Sub J6_RenameIsStored()
+    Public Sub RenameIsStored()
         NewDatabase()
         AddFolder("1", "new folder", "root", 0)
         Dim form As Form1 = Start()
@@ -78,7 +78,7 @@ Module FolderTests
         Check(Start().TreeView1.Nodes(0).Text = "letters", "the new name at the next start")
     End Sub
 
-    Public Sub J7_DeleteFolder()
+    Public Sub DeleteFolder()
         Dim folder As String = NewDatabase()
         AddFolder("1", "alpha", "root", 0)
         AddFolder("2", "beta", "root", 0)
@@ -110,7 +110,7 @@ Module FolderTests
         Check(message.Contains("please select a node first"), "no folder selected once the last is gone")
     End Sub
 
-    Public Sub J8_CutAndPasteFolder()
+    Public Sub CutAndPasteFolder()
         NewDatabase()
         AddFolder("1", "alpha", "root", 0)
         AddFolder("2", "beta", "root", 0)
@@ -133,7 +133,7 @@ Module FolderTests
         Check(Sql("select father from node where key = '2'").SequenceEqual({"root"}), "beta stays")
     End Sub
 
-    Public Sub J9_SearchFolders()
+    Public Sub SearchFolders()
         Dim folder As String = NewDatabase()
         AddFolder("1", "apple one", "root", 0)
         AddFolder("2", "pear", "root", 0)

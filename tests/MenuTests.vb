@@ -4,7 +4,7 @@ Module MenuTests
         Return IO.Path.Combine(Application.StartupPath, name)
     End Function
 
-    Public Sub J21_BackupDatabase()
+    Public Sub BackupDatabase()
         Dim copy As String = IO.Path.Combine(NewDatabase(), "backup.mdb")
         Dim form As Form1 = Start()
         Answer(FileName(copy), Press("Save"))
@@ -12,7 +12,7 @@ Module MenuTests
         Check(IO.File.ReadAllBytes(copy).SequenceEqual(IO.File.ReadAllBytes(Program("node1.mdb"))), "a copy of node1.mdb")
     End Sub
 
-    Public Sub J22_RestoreDatabase()
+    Public Sub RestoreDatabase()
         Dim chosen As String = IO.Path.Combine(NewDatabase(), "node1.mdb")
         AddFolder("1", "restored", "root", 0)
         Dim saved As Byte() = IO.File.ReadAllBytes(Program("node1.mdb"))
@@ -29,7 +29,7 @@ Module MenuTests
         End Try
     End Sub
 
-    Public Sub J23_About()
+    Public Sub About()
         NewDatabase()
         Dim form As Form1 = Start()
         Dim shown As List(Of String) = Answer(Press("OK"))
@@ -37,7 +37,7 @@ Module MenuTests
         Check(shown.Contains(My.Application.Info.Title & "   version " & My.Application.Info.Version.ToString()), "title and version")
     End Sub
 
-    Public Sub J25_RegisterKeepsTheTrial()
+    Public Sub RegisterKeepsTheTrial()
         WithoutTrialFiles(
             Sub()
                 NewDatabase()

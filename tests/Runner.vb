@@ -1,5 +1,5 @@
-' Runs every Public Sub of the test modules whose name starts with "J" on the real Form1, each on
-' its own copy of node1.mdb, and ends with the line "N passed, N failed".
+' Runs every Public Sub with no parameters of the modules whose name ends in "Tests" on the real
+' Form1, each on its own copy of node1.mdb, and ends with the line "N passed, N failed".
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
@@ -10,8 +10,9 @@ Module Runner
     Function Main() As Integer
         Dim passed, failed As Integer
         For Each t As Type In GetType(Runner).Assembly.GetTypes()
+            If Not t.Name.EndsWith("Tests") Then Continue For
             For Each m As MethodInfo In t.GetMethods(BindingFlags.Public Or BindingFlags.Static Or BindingFlags.DeclaredOnly)
-                If Not m.Name.StartsWith("J") Then Continue For
+                If m.ReturnType IsNot GetType(Void) OrElse m.GetParameters().Length > 0 Then Continue For
                 Try
                     m.Invoke(Nothing, Nothing)
                     passed += 1

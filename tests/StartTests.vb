@@ -1,6 +1,6 @@
 Module StartTests
 
-    Public Sub J1_StartShowsTheStoredTree()
+    Public Sub StartShowsTheStoredTree()
         NewDatabase()
         AddFolder("1", "alpha", "root", 0)
         AddFolder("2", "beta", "root", 0)
@@ -12,7 +12,7 @@ Module StartTests
         Check(roots(0).Nodes.Count = 1 AndAlso roots(0).Nodes(0).Text = "child" AndAlso roots(0).Nodes(0).Tag = "3", "the child under its father")
     End Sub
 
-    Public Sub J2_RedrawDrawsTheTableAgain()
+    Public Sub RedrawDrawsTheTableAgain()
         NewDatabase()
         AddFolder("1", "alpha", "root", 0)
         Dim form As Form1 = Start()
