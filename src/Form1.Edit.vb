@@ -63,17 +63,15 @@ Partial Public Class Form1
                 bsfile.Position = bsfile.Find("url", tempcut)
                 datacrow = bsfile.Current
                 datacrow2 = bsnode.Current
-                ' Columns are read by index here, so this depends on the column order of both
-                ' tables.
-                Dim pstr2 As String = datacrow.Row(2).ToString
+                Dim pstr2 As String = datacrow.Row("key").ToString
                 ' This drops the source folder from the list: "@3@7@" with folder 3 removed
                 ' becomes "@7@".
-                Dim lishu As String = pstr2.Replace("@" & datacrow2.Row(4) & "@", "@")
+                Dim lishu As String = pstr2.Replace("@" & datacrow2.Row("key") & "@", "@")
                 ' A bare "@" means no folder lists the file any more, so its row is deleted.
                 If lishu = "@" Then
                     bsfile.RemoveCurrent()
                 Else
-                    datacrow.Row(2) = lishu
+                    datacrow.Row("key") = lishu
                 End If
                 ' The cut item is taken off the list view as well.
                 c.Remove()
@@ -261,12 +259,12 @@ Partial Public Class Form1
             bsfile.Position = bsfile.Find("url", tempcut)
             datacrow = bsfile.Current
             datacrow2 = bsnode.Current
-            Dim pstr2 As String = datacrow.Row(2).ToString
-            Dim lishu As String = pstr2.Replace("@" & datacrow2.Row(4) & "@", "@")
+            Dim pstr2 As String = datacrow.Row("key").ToString
+            Dim lishu As String = pstr2.Replace("@" & datacrow2.Row("key") & "@", "@")
             If lishu = "@" Then
                 bsfile.RemoveCurrent()
             Else
-                datacrow.Row(2) = lishu
+                datacrow.Row("key") = lishu
             End If
             c.Remove()
         Next

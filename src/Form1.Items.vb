@@ -250,11 +250,11 @@ Partial Public Class Form1
                 bsfile.Position = bsfile.Find("url", path) 'find item
                 rowfile = bsfile.Current
                 rownode = bsnode.Current
-                k1 = rowfile.Row(2).ToString
+                k1 = rowfile.Row("key").ToString
                 ' Replacing "@k@" with a single "@" keeps the delimiters of the neighbouring keys.
                 ' For example, "@3@7@" without node 7 gives "@3@". Removing the only node leaves
                 ' just "@".
-                tmp = k1.Replace("@" & rownode.Row(4) & "@", "@")    ' delete node key in the "key" column
+                tmp = k1.Replace("@" & rownode.Row("key") & "@", "@")    ' delete node key in the "key" column
                 ' A bare "@" means no node refers to the file any more, so the row itself is
                 ' removed.
                 If tmp = "@" Then   'Only one node key,delete the file
@@ -264,7 +264,7 @@ Partial Public Class Form1
                     bsfile.RemoveCurrent()
 
                 Else
-                    rowfile.Row(2) = tmp
+                    rowfile.Row("key") = tmp
 
                 End If
                 ite.Remove()  ' delete the file in listview
