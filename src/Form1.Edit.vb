@@ -94,9 +94,6 @@ Partial Public Class Form1
         For Each listitem In ListView1.Items
             listitem.BackColor = Nothing
         Next
-        ReDim copys(0)
-        copys(0) = "12"
-        copys = Nothing
         ' With nothing selected this gives an empty array, and a later paste adds nothing.
         ReDim copys(ListView1.SelectedItems.Count - 1)
         Dim m As Integer
@@ -365,7 +362,6 @@ Partial Public Class Form1
         Dim newdate As Integer
         Dim dbkey As String
 
-        Dim newnode As New TreeNode
         If Not select_node Then
             MsgBox("please select a node first!") : Exit Sub
         End If
@@ -384,8 +380,6 @@ Partial Public Class Form1
         newdate = newdate + 1
         dbkey = newdate
         TreeView1.BeginUpdate()
-        newnode.Name = "new folder1"
-        newnode.Tag = dbkey
         ' The node's Name is set to the key, so Nodes.Find(key) can find it here and in pastenode.
         TreeView1.SelectedNode.Nodes.Add(dbkey, "new folder1")
         TreeView1.SelectedNode.Nodes(TreeView1.SelectedNode.Nodes.Count - 1).Tag = dbkey
@@ -420,7 +414,6 @@ Partial Public Class Form1
         creatrootnode()
     End Sub
     Private Sub creatrootnode()
-        Dim newnode As New TreeNode
         Dim datarow As DataRowView
         Dim newdate As Integer
         Dim dbkey As String

@@ -4,7 +4,6 @@ Partial Public Class Form1
     Private Sub load_file_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles load_file.Click
         Dim rownote1, rownode As DataRowView
         Dim p As Integer
-        Dim tmp As String
         If select_node = False Then  'test if a node eas selected
             MsgBox("please select a node first")
         Else
@@ -38,22 +37,17 @@ Partial Public Class Form1
                     ' directory is Substring(0, 4) = "C:\a" and the name is Substring(5, 5) =
                     ' "b.txt".
                     p = InStrRev(filename, IO.Path.DirectorySeparatorChar)
-                    Dim tmp1 As String
-                    Dim tmp2 As String
-                    tmp1 = filename.Substring(0, p - 1)
-                    tmp2 = filename.Substring(p, filename.Length - p)
                     ' The path column is overwritten with the directory, without a trailing
                     ' backslash. Open, export, delete and copy rebuild the full name as path + "\"
                     ' + filename.
-                    rownote1.Row("path") = tmp1
+                    rownote1.Row("path") = filename.Substring(0, p - 1)
                     ' A file key is a list of node keys, each wrapped in "@", such as "@3@7@".
                     ' This is how one file belongs to several nodes.
                     rownote1.Row("key") = "@" & rownode.Row("key") & "@" 'key include "node key" in the node list 
                     rownote1.Row("filesize") = My.Computer.FileSystem.GetFileInfo(filename).Length
-                    rownote1.Row("filename") = tmp2
+                    rownote1.Row("filename") = filename.Substring(p, filename.Length - p)
 
                     '-------insert into file and show in the listview-----
-                    tmp = ListView1.Items.Count + 1
                     ListView1.Items.Add(rownote1.Row("filename"), 1)
 
                     ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("path"))
@@ -87,19 +81,14 @@ Partial Public Class Form1
                         rownote1.Row("url") = filename
 
                         p = InStrRev(filename, IO.Path.DirectorySeparatorChar)
-                        Dim tmp1 As String
-                        Dim tmp2 As String
-                        tmp1 = filename.Substring(0, p - 1)
-                        tmp2 = filename.Substring(p, filename.Length - p)
-                        rownote1.Row("path") = tmp1
+                        rownote1.Row("path") = filename.Substring(0, p - 1)
                         rownote1.Row("key") = "@" & rownode.Row("key") & "@"
                         rownote1.Row("filesize") = My.Computer.FileSystem.GetFileInfo(filename).Length
-                        rownote1.Row("filename") = tmp2
+                        rownote1.Row("filename") = filename.Substring(p, filename.Length - p)
 
 
                         '-------insert into file and show in list view ----
 
-                        tmp = ListView1.Items.Count + 1
                         ListView1.Items.Add(rownote1.Row("filename"), 1)
 
                         ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("path"))
@@ -230,7 +219,7 @@ Partial Public Class Form1
     End Sub
     Private Sub deleteitem()
         Dim rowfile, rownode As DataRowView
-        Dim path, k1, tmp As String
+        Dim path, tmp As String
         If ListView1.SelectedItems.Count = 0 Then
             MsgBox("please selected items first!")
 
@@ -250,11 +239,10 @@ Partial Public Class Form1
                 bsfile.Position = bsfile.Find("url", path) 'find item
                 rowfile = bsfile.Current
                 rownode = bsnode.Current
-                k1 = rowfile.Row("key").ToString
                 ' Replacing "@k@" with a single "@" keeps the delimiters of the neighbouring keys.
                 ' For example, "@3@7@" without node 7 gives "@3@". Removing the only node leaves
                 ' just "@".
-                tmp = k1.Replace("@" & rownode.Row("key") & "@", "@")    ' delete node key in the "key" column
+                tmp = rowfile.Row("key").ToString.Replace("@" & rownode.Row("key") & "@", "@")    ' delete node key in the "key" column
                 ' A bare "@" means no node refers to the file any more, so the row itself is
                 ' removed.
                 If tmp = "@" Then   'Only one node key,delete the file

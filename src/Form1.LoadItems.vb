@@ -18,13 +18,11 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        Dim filenames() As String
-        filenames = od.FileNames
         Me.Cursor = Cursors.WaitCursor
         Dim filename As String
         ' Each chosen file is handled in turn: a new url gets a new row, while a known url is only
         ' retagged with this node.
-        For Each filename In filenames
+        For Each filename In od.FileNames
             '对第一个文件的单独处理
             If bsfile.Count = 0 Then
                 ' With an empty list there is no current row to compare against, so the first file
@@ -43,17 +41,12 @@ Partial Public Class Form1
                 ' InStrRev gives the 1-based position of the last "\". For "C:\a\b.txt" it is 5,
                 ' so the path is "C:\a" and the name is "b.txt".
                 index = InStrRev(filename, IO.Path.DirectorySeparatorChar)
-                Dim mypath, name As String
-                mypath = filename.Substring(0, index - 1)
-                name = filename.Substring(index, filename.Length - index)
-                myview.Row.Item("path") = mypath
+                myview.Row.Item("path") = filename.Substring(0, index - 1)
                 ' A new entry's key holds one "@<node key>@" marker; each further node is appended
                 ' as "<node key>@".
                 myview.Row.Item("key") = "@" & mynodeview.Row.Item("key") & "@"
                 myview.Row.Item("filesize") = My.Computer.FileSystem.GetFileInfo(filename).Length
-                myview.Row.Item("filename") = name
-                Dim index1 As String
-                index1 = (ListView1.Items.Count + 1)
+                myview.Row.Item("filename") = filename.Substring(index, filename.Length - index)
                 ' Image index 1 marks a file and 0 a folder; sub-items follow the detail columns
                 ' in the order path, size, load time.
                 ListView1.Items.Add(myview.Row("filename"), 1)
@@ -82,15 +75,10 @@ Partial Public Class Form1
                 myview.Row.Item("url") = filename
                 Dim index As Integer
                 index = InStrRev(filename, IO.Path.DirectorySeparatorChar)
-                Dim mypath, name As String
-                mypath = filename.Substring(0, index - 1)
-                name = filename.Substring(index, filename.Length - index)
-                myview.Row.Item("path") = mypath
+                myview.Row.Item("path") = filename.Substring(0, index - 1)
                 myview.Row.Item("key") = "@" & mynodeview.Row.Item("key") & "@"
                 myview.Row.Item("filesize") = My.Computer.FileSystem.GetFileInfo(filename).Length
-                myview.Row.Item("filename") = name
-                Dim index1 As String
-                index1 = (ListView1.Items.Count + 1)
+                myview.Row.Item("filename") = filename.Substring(index, filename.Length - index)
                 ListView1.Items.Add(myview.Row("filename"), 1)
                 ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(myview.Row("path"))
                 ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(myview.Row("filesize"))
@@ -176,8 +164,6 @@ Partial Public Class Form1
             Else
                 myview.Row.Item("filename") = name
             End If
-            Dim index1 As String
-            index1 = (ListView1.Items.Count + 1)
             ListView1.Items.Add(myview.Row("filename"), 0)
             ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(myview.Row("url"))
             ListView1.Items(ListView1.Items.Count - 1).SubItems.Add("")
@@ -223,8 +209,6 @@ Partial Public Class Form1
             Else
                 myview.Row.Item("filename") = name
             End If
-            Dim index1 As String
-            index1 = (ListView1.Items.Count + 1)
             ListView1.Items.Add(myview.Row("filename"), 0)
             ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(myview.Row("url"))
             ListView1.Items(ListView1.Items.Count - 1).SubItems.Add("")
@@ -246,8 +230,6 @@ Partial Public Class Form1
                 ' node's marker alone.
                 view.Row("key") = "@" & nodeview.Row("key") & "@"
             End Try
-            Dim index1 As String
-            index1 = (ListView1.Items.Count + 1)
             ListView1.Items.Add(view.Row("filename"), 0)
             ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(view.Row("url"))
             ListView1.Items(ListView1.Items.Count - 1).SubItems.Add("")

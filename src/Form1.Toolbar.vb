@@ -73,8 +73,7 @@ Partial Public Class Form1
     Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton13.Click
         Dim current_node As TreeNode
         Dim drv As DataRowView
-        Dim searchname As String = ToolStripTextBox1.Text
-        findnode(searchname)
+        findnode(ToolStripTextBox1.Text)
 
         Try
             drv = bsnodefind.Current()
@@ -159,7 +158,7 @@ Partial Public Class Form1
         Dim p As New ProcessStartInfo
         p.FileName = Application.StartupPath & "\Virtual_folder.htm"
         p.UseShellExecute = True
-        Dim proc As Process = Process.Start(p)
+        Process.Start(p)
 
     End Sub
     Private Sub RegisterToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterToolStripMenuItem1.Click

@@ -20,12 +20,11 @@ Partial Public Class Form1
         ' been selected.
         select_node = True
 
-        Dim sql1 As String = "select * from file where instr( key ,?)> 0"
         cmd1.CommandType = CommandType.Text
-        cmd1.CommandText = sql1
+        cmd1.CommandText = "select * from file where instr( key ,?)> 0"
         ' Keys are wrapped in "@" so a search for node "1" matches "@1@" but not "@12@". A file
         ' row may list several nodes, as "@1@7@", and then shows under each of them.
-        cmd1.Parameters.AddWithValue("@key", CStr("@" & c4.Row("key") & "@"))
+        cmd1.Parameters.AddWithValue("@key", "@" & c4.Row("key") & "@")
         cmd1.Connection = con
         da1.SelectCommand = cmd1
         da1.Fill(ds3, "file")
@@ -34,7 +33,6 @@ Partial Public Class Form1
 
         Dim c3 As DataRowView
         Dim i As Integer
-        Dim lvindex As String
 
         If bs3.Count > 0 Then
             ' Rows are walked with Current and MoveNext, so the count gives the number of steps
@@ -42,8 +40,6 @@ Partial Public Class Form1
             For i = 1 To bs3.Count
 
                 c3 = bs3.Current
-
-                lvindex = ListView1.Items.Count + 1
 
                 ' An empty filesize marks a folder entry (image 0). Anything else is a file (image
                 ' 1). Entries whose folder or file is gone from disk are drawn in BurlyWood.
@@ -153,9 +149,8 @@ Partial Public Class Form1
 
         Dim c1, c4 As DataRowView
         Dim pos As Integer
-        Dim path, filename As String
+        Dim filename As String
 
-        Dim lvindex As String
         If Not select_node Then
             MsgBox("please select a node first")
         Else
@@ -180,7 +175,6 @@ Partial Public Class Form1
                 If pos = 0 Then
                     filename = fd.SelectedPath
                 Else
-                    path = fd.SelectedPath.Substring(0, Math.Max(pos - 2, 0))
                     filename = fd.SelectedPath.Substring(pos, fd.SelectedPath.Length - pos)
                 End If
 
@@ -194,7 +188,6 @@ Partial Public Class Form1
                 c1.Row("filename") = filename
 
 
-                lvindex = ListView1.Items.Count + 1
                 ListView1.Items.Add(c1.Row("filename"), 0)
 
                 ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("url"))
@@ -225,7 +218,6 @@ Partial Public Class Form1
                     If pos = 0 Then
                         filename = fd.SelectedPath
                     Else
-                        path = fd.SelectedPath.Substring(0, Math.Max(pos - 2, 0))
                         filename = fd.SelectedPath.Substring(pos, fd.SelectedPath.Length - pos)
                     End If
                     c1.Row("path") = fd.SelectedPath
@@ -233,7 +225,6 @@ Partial Public Class Form1
                     c1.Row("filesize") = ""
                     c1.Row("filename") = filename
 
-                    lvindex = ListView1.Items.Count + 1
                     ListView1.Items.Add(c1.Row("filename"), 0)
 
                     ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("url"))
@@ -254,7 +245,6 @@ Partial Public Class Form1
                     Catch ex As Exception
                         c1.Row("key") = "@" & c4.Row("key") & "@"
                     End Try
-                    lvindex = ListView1.Items.Count + 1
                     ListView1.Items.Add(c1.Row("filename"), 0)
                     ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("url"))
                     ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("")
