@@ -9,30 +9,30 @@ Partial Public Class Form1
     Private Sub pasteitem()
         If copys Is Nothing Then Exit Sub
         bsnode.Position = node_pos
-        Dim datacrow As DataRowView
-        Dim datacrow2 As DataRowView
+        Dim rownode As DataRowView
+        Dim rowfile As DataRowView
         bsfile.MoveFirst()
         Dim str As String
         For Each str In copys
             ' An entry deleted since the copy or cut has no row, and Find gives -1.
             If bsfile.Find("url", str) < 0 Then Continue For
             bsfile.Position = bsfile.Find("url", str)
-            datacrow = bsnode.Current
-            datacrow2 = bsfile.Current
+            rownode = bsnode.Current
+            rowfile = bsfile.Current
             ' A file row's key is an '@'-delimited list of folder keys, such as "@3@7@". Matching
             ' with the '@' on both sides keeps folder 3 from matching 13. Files already in the
             ' target are skipped.
-            If InStr(datacrow2.Row("key"), "@" & datacrow.Row("key") & "@") <= 0 Then
+            If InStr(rowfile.Row("key"), "@" & rownode.Row("key") & "@") <= 0 Then
                 ' This relies on the stored list ending in '@': "@3@" plus "7@" gives "@3@7@".
-                datacrow2.Row("key") = datacrow2.Row("key") & datacrow.Row("key") & "@"
-                If datacrow2.Row("filesize") = "" Then
-                    ListView1.Items.Add(datacrow2.Row("filename"), 0)
+                rowfile.Row("key") = rowfile.Row("key") & rownode.Row("key") & "@"
+                If rowfile.Row("filesize") = "" Then
+                    ListView1.Items.Add(rowfile.Row("filename"), 0)
                 Else
-                    ListView1.Items.Add(datacrow2.Row("filename"), 1)
+                    ListView1.Items.Add(rowfile.Row("filename"), 1)
                 End If
-                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(datacrow2.Row("path"))
-                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(datacrow2.Row("filesize"))
-                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(datacrow2.Row("loadtime"))
+                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("path"))
+                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("filesize"))
+                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("loadtime"))
             End If
         Next
         bsfile.EndEdit()
@@ -49,29 +49,28 @@ Partial Public Class Form1
         ' paste back into the source folder leaves the cut waiting.
         bsnode.Position = cutfilenode
         If cutorcopy = True And cutfilenode <> node_pos Then
-            Dim tempcut As String
+            Dim url As String
             Dim c As ListViewItem
             For Each c In cutitem
                 ' An empty size column marks a folder entry, whose url is the path alone. A file's
                 ' url is path\filename.
                 If c.SubItems(2).Text = "" Then
-                    tempcut = c.SubItems(1).Text
+                    url = c.SubItems(1).Text
                 Else
-                    tempcut = c.SubItems(1).Text & IO.Path.DirectorySeparatorChar & c.SubItems(0).Text
+                    url = c.SubItems(1).Text & IO.Path.DirectorySeparatorChar & c.SubItems(0).Text
                 End If
-                If bsfile.Find("url", tempcut) < 0 Then Continue For
-                bsfile.Position = bsfile.Find("url", tempcut)
-                datacrow = bsfile.Current
-                datacrow2 = bsnode.Current
-                Dim pstr2 As String = datacrow.Row("key").ToString
+                If bsfile.Find("url", url) < 0 Then Continue For
+                bsfile.Position = bsfile.Find("url", url)
+                rowfile = bsfile.Current
+                rownode = bsnode.Current
                 ' This drops the source folder from the list: "@3@7@" with folder 3 removed
                 ' becomes "@7@".
-                Dim lishu As String = pstr2.Replace("@" & datacrow2.Row("key") & "@", "@")
+                Dim newkey As String = rowfile.Row("key").ToString.Replace("@" & rownode.Row("key") & "@", "@")
                 ' A bare "@" means no folder lists the file any more, so its row is deleted.
-                If lishu = "@" Then
+                If newkey = "@" Then
                     bsfile.RemoveCurrent()
                 Else
-                    datacrow.Row("key") = lishu
+                    rowfile.Row("key") = newkey
                 End If
                 ' The cut item is taken off the list view as well.
                 c.Remove()
@@ -139,8 +138,8 @@ Partial Public Class Form1
         pastenode()
     End Sub
     Private Sub pastenode()
-        Dim datacrow As DataRowView
-        Dim datacrow2 As DataRowView
+        Dim cutrow As DataRowView
+        Dim targetrow As DataRowView
         If nodecut Is Nothing Then Exit Sub
         If TreeView1.SelectedNode Is Nothing Then Exit Sub
         Dim oldpos As Integer
@@ -152,9 +151,9 @@ Partial Public Class Form1
             TreeView1.Nodes.Insert(Math.Max(oldpos - 1, 0), nodecut)
             'dataset
             bsnode.Position = bsnode.Find("key", nodecut.Tag)
-            datacrow = bsnode.Current
-            datacrow.Row("father") = "root"
-            GetAllsubNodes(nodecut, 0)
+            cutrow = bsnode.Current
+            cutrow.Row("father") = "root"
+            setsubtreedepth(nodecut, 0)
         Else
             ' If the target is inside the cut subtree, the paste is refused. Moving a node under
             ' itself would break the tree.
@@ -170,13 +169,13 @@ Partial Public Class Form1
                 'dataset
                 Dim depthpar As Integer
                 bsnode.Position = bsnode.Find("key", TreeView1.SelectedNode.Tag)
-                datacrow2 = bsnode.Current
+                targetrow = bsnode.Current
                 bsnode.Position = bsnode.Find("key", nodecut.Tag)
-                datacrow = bsnode.Current
+                cutrow = bsnode.Current
                 ' The cut node takes the target's father, so it becomes a sibling of the target.
-                datacrow.Row("father") = datacrow2.Row("father")
-                depthpar = datacrow2.Row("depth")
-                GetAllsubNodes(nodecut, depthpar)
+                cutrow.Row("father") = targetrow.Row("father")
+                depthpar = targetrow.Row("depth")
+                setsubtreedepth(nodecut, depthpar)
             End If
         End If
         bsnode.EndEdit()
@@ -192,13 +191,13 @@ Partial Public Class Form1
     ''' Sets depth through the whole subtree, with each child one below its parent. A moved node at
     ''' depth 2 gives its children depth 3.
     ''' </summary>
-    Private Sub GetAllsubNodes(ByVal nodesp As TreeNode, ByVal depthpar As Integer)
+    Private Sub setsubtreedepth(ByVal nodesp As TreeNode, ByVal depthpar As Integer)
         bsnode.Position = bsnode.Find("key", nodesp.Tag)
         Dim rowview As DataRowView = bsnode.Current
         rowview.Row("depth") = depthpar
         Dim tempnode As TreeNode
         For Each tempnode In nodesp.Nodes
-            GetAllsubNodes(tempnode, depthpar + 1)
+            setsubtreedepth(tempnode, depthpar + 1)
         Next
     End Sub
 
@@ -233,8 +232,8 @@ Partial Public Class Form1
         If MsgBox("This operation will delete the node and all subnodes(if exist).Are you sure?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
-        Dim datacrow As DataRowView
-        Dim datacrow2 As DataRowView
+        Dim rowfile As DataRowView
+        Dim rownode As DataRowView
         Dim delnode As TreeNode = TreeView1.SelectedNode
         If delnode Is Nothing Then Exit Sub
         ' Set again when another folder is selected, during the delete or after it.
@@ -243,25 +242,24 @@ Partial Public Class Form1
         ' without moving it.
         bsnode.Position = bsnode.Find("key", delnode.Tag)
         Me.Cursor = Cursors.WaitCursor
-        Dim tempcut As String
+        Dim url As String
         Dim c As ListViewItem
         ' Only files listed in the view are detached from the deleted folder. Files that belong to
         ' no other folder lose their rows.
         For Each c In New ArrayList(ListView1.Items)
             If c.SubItems(2).Text = "" Then
-                tempcut = c.SubItems(1).Text
+                url = c.SubItems(1).Text
             Else
-                tempcut = c.SubItems(1).Text & IO.Path.DirectorySeparatorChar & c.SubItems(0).Text
+                url = c.SubItems(1).Text & IO.Path.DirectorySeparatorChar & c.SubItems(0).Text
             End If
-            bsfile.Position = bsfile.Find("url", tempcut)
-            datacrow = bsfile.Current
-            datacrow2 = bsnode.Current
-            Dim pstr2 As String = datacrow.Row("key").ToString
-            Dim lishu As String = pstr2.Replace("@" & datacrow2.Row("key") & "@", "@")
-            If lishu = "@" Then
+            bsfile.Position = bsfile.Find("url", url)
+            rowfile = bsfile.Current
+            rownode = bsnode.Current
+            Dim newkey As String = rowfile.Row("key").ToString.Replace("@" & rownode.Row("key") & "@", "@")
+            If newkey = "@" Then
                 bsfile.RemoveCurrent()
             Else
-                datacrow.Row("key") = lishu
+                rowfile.Row("key") = newkey
             End If
             c.Remove()
         Next
@@ -270,8 +268,8 @@ Partial Public Class Form1
         FileTableAdapter.Fill(Node1DataSet1.file)
         Me.Cursor = Cursors.Default
         ' The node cursor is still on the deleted folder's row.
-        datacrow = bsnode.Current
-        datacrow.Delete()
+        rownode = bsnode.Current
+        rownode.Delete()
         deletesubnodes(delnode)
         FileTableAdapter.Update(Node1DataSet1.file)
         bsnode.EndEdit()
@@ -290,11 +288,11 @@ Partial Public Class Form1
             bsnode.Position = bsnode.Find("key", tempnode.Tag)
             bsnode.RemoveCurrent()
             For Each filerow As DataRow In Node1DataSet1.file.Select()
-                Dim lishu As String = filerow("key").ToString.Replace("@" & tempnode.Tag & "@", "@")
-                If lishu = "@" Then
+                Dim newkey As String = filerow("key").ToString.Replace("@" & tempnode.Tag & "@", "@")
+                If newkey = "@" Then
                     filerow.Delete()
-                ElseIf lishu <> filerow("key").ToString Then
-                    filerow("key") = lishu
+                ElseIf newkey <> filerow("key").ToString Then
+                    filerow("key") = newkey
                 End If
             Next
         Next
@@ -359,7 +357,7 @@ Partial Public Class Form1
             My.Computer.FileSystem.WriteAllText(Environment.SystemDirectory & "\ci.dll", "59190", False)
         End If
         Dim datarow As DataRowView
-        Dim newdate As Integer
+        Dim newid As Integer
         Dim dbkey As String
 
         If Not select_node Then
@@ -372,13 +370,13 @@ Partial Public Class Form1
 
         datarow = bsnode.Current
         If bsnode.Count = 0 Then
-            newdate = 0
+            newid = 0
         Else
-            newdate = datarow.Row("id")
+            newid = datarow.Row("id")
         End If
 
-        newdate = newdate + 1
-        dbkey = newdate
+        newid = newid + 1
+        dbkey = newid
         TreeView1.BeginUpdate()
         ' The node's Name is set to the key, so Nodes.Find(key) can find it here and in pastenode.
         TreeView1.SelectedNode.Nodes.Add(dbkey, "new folder1")
@@ -415,22 +413,22 @@ Partial Public Class Form1
     End Sub
     Private Sub creatrootnode()
         Dim datarow As DataRowView
-        Dim newdate As Integer
+        Dim newid As Integer
         Dim dbkey As String
         bsnode.Sort = "id"
         bsnode.MoveLast()
         datarow = bsnode.Current
         If bsnode.Count = 0 Then
-            newdate = 0
+            newid = 0
         Else
-            newdate = datarow.Row("id")
+            newid = datarow.Row("id")
         End If
 
-        newdate = newdate + 1
-        dbkey = newdate
+        newid = newid + 1
+        dbkey = newid
         TreeView1.BeginUpdate()
         ' The key is used as the node Name so that Find works, as it does for subnodes.
-        TreeView1.Nodes.Add(newdate, "new folder")
+        TreeView1.Nodes.Add(newid, "new folder")
 
         TreeView1.Nodes(TreeView1.Nodes.Count - 1).Tag = dbkey
         TreeView1.EndUpdate()

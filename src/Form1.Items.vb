@@ -2,7 +2,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub load_file_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles load_file.Click
-        Dim rownote1, rownode As DataRowView
+        Dim rowfile, rownode As DataRowView
         Dim p As Integer
         If select_node = False Then  'test if a node eas selected
             MsgBox("please select a node first")
@@ -24,14 +24,14 @@ Partial Public Class Form1
 
                     bsfile.AddNew()
                     bsfile.MoveLast()
-                    rownote1 = bsfile.Current
+                    rowfile = bsfile.Current
 
                     bsnode.Position = node_pos
                     rownode = bsnode.Current
 
-                    rownote1.Row("path") = filename
-                    rownote1.Row("loadtime") = Now()
-                    rownote1.Row("url") = filename
+                    rowfile.Row("path") = filename
+                    rowfile.Row("loadtime") = Now()
+                    rowfile.Row("url") = filename
 
                     ' InStrRev is 1-based and Substring is 0-based. For "C:\a\b.txt", p = 5, the
                     ' directory is Substring(0, 4) = "C:\a" and the name is Substring(5, 5) =
@@ -40,19 +40,19 @@ Partial Public Class Form1
                     ' The path column is overwritten with the directory, without a trailing
                     ' backslash. Open, export, delete and copy rebuild the full name as path + "\"
                     ' + filename.
-                    rownote1.Row("path") = filename.Substring(0, p - 1)
+                    rowfile.Row("path") = filename.Substring(0, p - 1)
                     ' A file key is a list of node keys, each wrapped in "@", such as "@3@7@".
                     ' This is how one file belongs to several nodes.
-                    rownote1.Row("key") = "@" & rownode.Row("key") & "@" 'key include "node key" in the node list 
-                    rownote1.Row("filesize") = My.Computer.FileSystem.GetFileInfo(filename).Length
-                    rownote1.Row("filename") = filename.Substring(p, filename.Length - p)
+                    rowfile.Row("key") = "@" & rownode.Row("key") & "@" 'key include "node key" in the node list 
+                    rowfile.Row("filesize") = My.Computer.FileSystem.GetFileInfo(filename).Length
+                    rowfile.Row("filename") = filename.Substring(p, filename.Length - p)
 
                     '-------insert into file and show in the listview-----
-                    ListView1.Items.Add(rownote1.Row("filename"), 1)
+                    ListView1.Items.Add(rowfile.Row("filename"), 1)
 
-                    ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("path"))
-                    ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("filesize"))
-                    ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("loadtime"))
+                    ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("path"))
+                    ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("filesize"))
+                    ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("loadtime"))
                     bsfile.EndEdit()
                     ' Update writes the pending rows to the database, and Fill then reloads the
                     ' table from it.
@@ -63,66 +63,66 @@ Partial Public Class Form1
 
                     bsfile.MoveFirst()
                     bsfile.Position = bsfile.Find("url", filename)   'search file 
-                    rownote1 = bsfile.Current
+                    rowfile = bsfile.Current
 
 
                     ' The url of the current row is compared again instead of trusting Find, so
                     ' any row that does not match makes this a new file.
-                    If Not rownote1.Row("url") = filename Then  'if the file is not exist,add the loaded file
+                    If Not rowfile.Row("url") = filename Then  'if the file is not exist,add the loaded file
                         bsfile.AddNew()
                         bsfile.MoveLast()
-                        rownote1 = bsfile.Current
+                        rowfile = bsfile.Current
 
                         bsnode.Position = node_pos
                         rownode = bsnode.Current
 
-                        rownote1.Row("path") = filename
-                        rownote1.Row("loadtime") = Now()
-                        rownote1.Row("url") = filename
+                        rowfile.Row("path") = filename
+                        rowfile.Row("loadtime") = Now()
+                        rowfile.Row("url") = filename
 
                         p = InStrRev(filename, IO.Path.DirectorySeparatorChar)
-                        rownote1.Row("path") = filename.Substring(0, p - 1)
-                        rownote1.Row("key") = "@" & rownode.Row("key") & "@"
-                        rownote1.Row("filesize") = My.Computer.FileSystem.GetFileInfo(filename).Length
-                        rownote1.Row("filename") = filename.Substring(p, filename.Length - p)
+                        rowfile.Row("path") = filename.Substring(0, p - 1)
+                        rowfile.Row("key") = "@" & rownode.Row("key") & "@"
+                        rowfile.Row("filesize") = My.Computer.FileSystem.GetFileInfo(filename).Length
+                        rowfile.Row("filename") = filename.Substring(p, filename.Length - p)
 
 
                         '-------insert into file and show in list view ----
 
-                        ListView1.Items.Add(rownote1.Row("filename"), 1)
+                        ListView1.Items.Add(rowfile.Row("filename"), 1)
 
-                        ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("path"))
-                        ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("filesize"))
-                        ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("loadtime"))
+                        ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("path"))
+                        ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("filesize"))
+                        ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("loadtime"))
 
                     Else  'if file existed
 
-                        rownote1 = bsfile.Current
+                        rowfile = bsfile.Current
                         rownode = bsnode.Current
 
 
                         Try
                             ' Node keys are matched with both delimiters, so node 1 is not found
                             ' inside a key such as "@12@".
-                            If InStr(rownote1.Row("key"), "@" & rownode.Row("key") & "@") = 0 Then   'if the file is not in this node
+                            If InStr(rowfile.Row("key"), "@" & rownode.Row("key") & "@") = 0 Then   'if the file is not in this node
                                 ' The stored key already ends in "@", so only the node key and one
                                 ' "@" are appended. For example, "@3@" plus node 7 gives "@3@7@".
-                                rownote1.Row("key") = rownote1.Row("key") & rownode.Row("key") & "@" ' add node key and "@" to the file key
-                                ListView1.Items.Add(rownote1.Row("filename"), 1)
-                                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("path"))
-                                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("filesize"))
-                                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("loadtime"))
+                                rowfile.Row("key") = rowfile.Row("key") & rownode.Row("key") & "@" ' add node key and "@" to the file key
+                                ListView1.Items.Add(rowfile.Row("filename"), 1)
+                                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("path"))
+                                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("filesize"))
+                                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("loadtime"))
                             End If
 
 
                         Catch ex As Exception  'after update database file and node always return error,so see it as a new file
                             ' When the check throws, the key is reset to hold only this node, and
                             ' any other node keys in it are dropped.
-                            rownote1.Row("key") = "@" & rownode.Row("key") & "@"
-                            ListView1.Items.Add(rownote1.Row("filename"), 1)
-                            ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("path"))
-                            ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("filesize"))
-                            ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rownote1.Row("loadtime"))
+                            rowfile.Row("key") = "@" & rownode.Row("key") & "@"
+                            ListView1.Items.Add(rowfile.Row("filename"), 1)
+                            ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("path"))
+                            ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("filesize"))
+                            ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("loadtime"))
                         End Try
                     End If
 
@@ -219,7 +219,7 @@ Partial Public Class Form1
     End Sub
     Private Sub deleteitem()
         Dim rowfile, rownode As DataRowView
-        Dim path, tmp As String
+        Dim path, newkey As String
         If ListView1.SelectedItems.Count = 0 Then
             MsgBox("please selected items first!")
 
@@ -242,17 +242,17 @@ Partial Public Class Form1
                 ' Replacing "@k@" with a single "@" keeps the delimiters of the neighbouring keys.
                 ' For example, "@3@7@" without node 7 gives "@3@". Removing the only node leaves
                 ' just "@".
-                tmp = rowfile.Row("key").ToString.Replace("@" & rownode.Row("key") & "@", "@")    ' delete node key in the "key" column
+                newkey = rowfile.Row("key").ToString.Replace("@" & rownode.Row("key") & "@", "@")    ' delete node key in the "key" column
                 ' A bare "@" means no node refers to the file any more, so the row itself is
                 ' removed.
-                If tmp = "@" Then   'Only one node key,delete the file
+                If newkey = "@" Then   'Only one node key,delete the file
 
                     ' The row is only marked removed here. The database delete happens in the
                     ' Update below.
                     bsfile.RemoveCurrent()
 
                 Else
-                    rowfile.Row("key") = tmp
+                    rowfile.Row("key") = newkey
 
                 End If
                 ite.Remove()  ' delete the file in listview

@@ -263,13 +263,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click
-        seleteallitem()
+        selectallitem()
     End Sub
 
     ''' <summary>
     ''' Selects every listed item; both Select All menus call this.
     ''' </summary>
-    Private Sub seleteallitem()
+    Private Sub selectallitem()
         For Each view As ListViewItem In ListView1.Items
             view.Selected = True
         Next
@@ -302,7 +302,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SelectAllToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem2.Click
-        seleteallitem()
+        selectallitem()
     End Sub
 
     Private Sub ExportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToolStripMenuItem.Click

@@ -4,7 +4,7 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub nodedetail(ByVal etag As String)
+    Private Sub nodedetail(ByVal nodekey As String)
 
         Dim cmd1 As New OleDbCommand
         Dim da1 As New OleDbDataAdapter
@@ -13,9 +13,9 @@ Partial Public Class Form1
         Me.Cursor = System.Windows.Forms.Cursors.Default
         ListView1.Items.Clear()
         bsnode.MoveFirst()
-        bsnode.Position = bsnode.Find("key", etag)
-        Dim c4 As DataRowView = bsnode.Current
-        depth = c4.Row("depth")
+        bsnode.Position = bsnode.Find("key", nodekey)
+        Dim rownode As DataRowView = bsnode.Current
+        depth = rownode.Row("depth")
         ' Set here and cleared after a delete. Both buttons refuse to act until a category has
         ' been selected.
         select_node = True
@@ -24,14 +24,14 @@ Partial Public Class Form1
         cmd1.CommandText = "select * from file where instr( key ,?)> 0"
         ' Keys are wrapped in "@" so a search for node "1" matches "@1@" but not "@12@". A file
         ' row may list several nodes, as "@1@7@", and then shows under each of them.
-        cmd1.Parameters.AddWithValue("@key", "@" & c4.Row("key") & "@")
+        cmd1.Parameters.AddWithValue("@key", "@" & rownode.Row("key") & "@")
         cmd1.Connection = con
         da1.SelectCommand = cmd1
         da1.Fill(ds3, "file")
         bs3.DataSource = ds3
         bs3.DataMember = "file"
 
-        Dim c3 As DataRowView
+        Dim rowfile As DataRowView
         Dim i As Integer
 
         If bs3.Count > 0 Then
@@ -39,25 +39,25 @@ Partial Public Class Form1
             ' and the index itself is never read.
             For i = 1 To bs3.Count
 
-                c3 = bs3.Current
+                rowfile = bs3.Current
 
                 ' An empty filesize marks a folder entry (image 0). Anything else is a file (image
                 ' 1). Entries whose folder or file is gone from disk are drawn in BurlyWood.
-                If c3.Row("filesize") = "" Then
-                    ListView1.Items.Add(c3.Row("filename"), 0)
-                    If My.Computer.FileSystem.DirectoryExists(c3.Row("url")) = False Then
+                If rowfile.Row("filesize") = "" Then
+                    ListView1.Items.Add(rowfile.Row("filename"), 0)
+                    If My.Computer.FileSystem.DirectoryExists(rowfile.Row("url")) = False Then
                         ListView1.Items.Item(ListView1.Items.Count - 1).ForeColor = Color.BurlyWood
                     End If
                 Else
-                    ListView1.Items.Add(c3.Row("filename"), 1)
-                    If My.Computer.FileSystem.FileExists(c3.Row("url")) = False Then
+                    ListView1.Items.Add(rowfile.Row("filename"), 1)
+                    If My.Computer.FileSystem.FileExists(rowfile.Row("url")) = False Then
                         ListView1.Items.Item(ListView1.Items.Count - 1).ForeColor = Color.BurlyWood
                     End If
                 End If
 
-                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c3.Row("path"))
-                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c3.Row("filesize"))
-                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c3.Row("loadtime"))
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("path"))
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("filesize"))
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("loadtime"))
 
                 bs3.MoveNext()
             Next
@@ -70,7 +70,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim c4 As DataRowView
+        Dim rownode As DataRowView
         If Not select_node Then
             MsgBox("please select a node first!")
         Else
@@ -78,13 +78,13 @@ Partial Public Class Form1
             ' Tree nodes are added with their key as the node name, so Find by key returns the
             ' selected node itself.
             Dim tnode As TreeNode() = Me.TreeView1.Nodes.Find(Me.TreeView1.SelectedNode.Tag, True)
-            Dim parentNode As TreeNode = tnode(0)
+            Dim delnode As TreeNode = tnode(0)
 
             bsnode.MoveFirst()
-            bsnode.Position = bsnode.Find("key", parentNode.Tag)
-            c4 = bsnode.Current
-            c4.Delete()
-            deletesubnodes(parentNode)
+            bsnode.Position = bsnode.Find("key", delnode.Tag)
+            rownode = bsnode.Current
+            rownode.Delete()
+            deletesubnodes(delnode)
             FileTableAdapter.Update(Node1DataSet1.file)
             bsnode.MoveFirst()
             bsnode.EndEdit()
@@ -113,7 +113,7 @@ Partial Public Class Form1
     ''' Draws the tree from the node table, as at start, on redraw and after a delete.
     ''' </summary>
     Private Sub drawtree()
-        Dim c4 As DataRowView
+        Dim rownode As DataRowView
         Dim i As Integer
         Dim tnode As TreeNode()
         Dim parentNode As TreeNode
@@ -124,19 +124,19 @@ Partial Public Class Form1
         bsnode.Sort = "depth"
         bsnode.MoveFirst()
         For i = 1 To bsnode.Count
-            c4 = bsnode.Current
+            rownode = bsnode.Current
             ' "root" in father marks a top-level category.
-            If c4.Row("father") = "root" Then
-                TreeView1.Nodes.Add(c4.Row("key"), c4.Row("name"))
-                TreeView1.Nodes.Item(TreeView1.Nodes.Count - 1).Tag = c4.Row("key")
+            If rownode.Row("father") = "root" Then
+                TreeView1.Nodes.Add(rownode.Row("key"), rownode.Row("name"))
+                TreeView1.Nodes.Item(TreeView1.Nodes.Count - 1).Tag = rownode.Row("key")
             Else
-                tnode = TreeView1.Nodes.Find(c4.Row("father"), True)
+                tnode = TreeView1.Nodes.Find(rownode.Row("father"), True)
                 ' A row whose father is not in the tree is skipped.
                 If tnode.Length = 0 Then
                 Else
                     parentNode = tnode(0)
-                    parentNode.Nodes.Add(c4.Row("key"), c4.Row("name"))
-                    parentNode.Nodes.Item(parentNode.Nodes.Count - 1).Tag = c4.Row("key")
+                    parentNode.Nodes.Add(rownode.Row("key"), rownode.Row("name"))
+                    parentNode.Nodes.Item(parentNode.Nodes.Count - 1).Tag = rownode.Row("key")
                 End If
             End If
             TreeView1.EndUpdate()
@@ -147,7 +147,7 @@ Partial Public Class Form1
 
     Private Sub load_folder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles load_folder.Click
 
-        Dim c1, c4 As DataRowView
+        Dim rowfile, rownode As DataRowView
         Dim pos As Integer
         Dim filename As String
 
@@ -164,9 +164,9 @@ Partial Public Class Form1
             If bsfile.Count = 0 Then
                 bsfile.AddNew()
                 bsfile.MoveLast()
-                c1 = bsfile.Current
+                rowfile = bsfile.Current
                 bsnode.Position = node_pos
-                c4 = bsnode.Current
+                rownode = bsnode.Current
 
                 ' InStrRev is 1-based, so Substring(pos) starts just after the last "\". For
                 ' "C:\data\docs" pos is 8 and filename is "docs". For a drive root such as "C:\"
@@ -178,21 +178,21 @@ Partial Public Class Form1
                     filename = fd.SelectedPath.Substring(pos, fd.SelectedPath.Length - pos)
                 End If
 
-                c1.Row("path") = fd.SelectedPath
+                rowfile.Row("path") = fd.SelectedPath
 
-                c1.Row("loadtime") = Now
-                c1.Row("url") = fd.SelectedPath
-                c1.Row("path") = fd.SelectedPath
-                c1.Row("key") = "@" & c4.Row("key") & "@"
-                c1.Row("filesize") = ""
-                c1.Row("filename") = filename
+                rowfile.Row("loadtime") = Now
+                rowfile.Row("url") = fd.SelectedPath
+                rowfile.Row("path") = fd.SelectedPath
+                rowfile.Row("key") = "@" & rownode.Row("key") & "@"
+                rowfile.Row("filesize") = ""
+                rowfile.Row("filename") = filename
 
 
-                ListView1.Items.Add(c1.Row("filename"), 0)
+                ListView1.Items.Add(rowfile.Row("filename"), 0)
 
-                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("url"))
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("url"))
                 ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("")
-                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("loadtime"))
+                ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("loadtime"))
                 ' Changes are written to the database and the table is then read back, so the
                 ' dataset matches what was stored.
                 bsfile.EndEdit()
@@ -202,53 +202,53 @@ Partial Public Class Form1
 
                 bsfile.MoveFirst()
                 bsfile.Position = bsfile.Find("url", fd.SelectedPath)
-                c1 = bsfile.Current
+                rowfile = bsfile.Current
                 ' A url that differs from the selected path means this folder is not stored yet,
                 ' so a new row is made for it.
-                If Not c1.Row("url") = fd.SelectedPath Then
+                If Not rowfile.Row("url") = fd.SelectedPath Then
                     bsfile.AddNew()
                     bsfile.MoveLast()
-                    c1 = bsfile.Current
+                    rowfile = bsfile.Current
                     bsnode.Position = node_pos
-                    c4 = bsnode.Current
-                    c1.Row("path") = fd.SelectedPath
-                    c1.Row("loadtime") = Now
-                    c1.Row("url") = fd.SelectedPath
+                    rownode = bsnode.Current
+                    rowfile.Row("path") = fd.SelectedPath
+                    rowfile.Row("loadtime") = Now
+                    rowfile.Row("url") = fd.SelectedPath
                     pos = InStrRev(fd.SelectedPath, IO.Path.DirectorySeparatorChar)
                     If pos = 0 Then
                         filename = fd.SelectedPath
                     Else
                         filename = fd.SelectedPath.Substring(pos, fd.SelectedPath.Length - pos)
                     End If
-                    c1.Row("path") = fd.SelectedPath
-                    c1.Row("key") = "@" & c4.Row("key") & "@"
-                    c1.Row("filesize") = ""
-                    c1.Row("filename") = filename
+                    rowfile.Row("path") = fd.SelectedPath
+                    rowfile.Row("key") = "@" & rownode.Row("key") & "@"
+                    rowfile.Row("filesize") = ""
+                    rowfile.Row("filename") = filename
 
-                    ListView1.Items.Add(c1.Row("filename"), 0)
+                    ListView1.Items.Add(rowfile.Row("filename"), 0)
 
-                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("url"))
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("url"))
                     ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("")
-                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("loadtime"))
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("loadtime"))
                 Else
-                    c1 = bsfile.Current
-                    c4 = bsnode.Current
+                    rowfile = bsfile.Current
+                    rownode = bsnode.Current
                     Try
                         ' The folder is already stored. This node is appended to its key list
                         ' unless already listed, so "@1@" becomes "@1@7@".
-                        If InStr(c1.Row("key"), "@" & c4.Row("key") & "@") = 0 Then
-                            c1.Row("key") = c1.Row("key") & c4.Row("key") & "@"
+                        If InStr(rowfile.Row("key"), "@" & rownode.Row("key") & "@") = 0 Then
+                            rowfile.Row("key") = rowfile.Row("key") & rownode.Row("key") & "@"
                         Else
                             ' Already in this node and listed, so it is not listed twice.
                             Exit Sub
                         End If
                     Catch ex As Exception
-                        c1.Row("key") = "@" & c4.Row("key") & "@"
+                        rowfile.Row("key") = "@" & rownode.Row("key") & "@"
                     End Try
-                    ListView1.Items.Add(c1.Row("filename"), 0)
-                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("url"))
+                    ListView1.Items.Add(rowfile.Row("filename"), 0)
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("url"))
                     ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add("")
-                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(c1.Row("loadtime"))
+                    ListView1.Items.Item(ListView1.Items.Count - 1).SubItems.Add(rowfile.Row("loadtime"))
                 End If
                 bsfile.EndEdit()
                 FileTableAdapter.Update(node1DataSet1.file)
